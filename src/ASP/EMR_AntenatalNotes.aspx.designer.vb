@@ -1,0 +1,932 @@
+Option Strict On
+Option Explicit On
+
+Imports System.Web.UI
+Imports System.Web.UI.HtmlControls
+
+Namespace ASP
+Partial Public Class emr_antenatalnotes_aspx
+    Inherits Global.EMR_AntenatalNotes
+
+    '''<summary>
+    '''txtworkplan control.
+    '''</summary>
+    '''<remarks>
+    '''Auto-generated field.
+    '''To modify move field declaration from designer file to code-behind file.
+    '''</remarks>
+    Protected WithEvents txtworkplan As Global.System.Web.UI.HtmlControls.HtmlTextArea
+
+    '''<summary>
+    '''chkexercise control.
+    '''</summary>
+    '''<remarks>
+    '''Auto-generated field.
+    '''To modify move field declaration from designer file to code-behind file.
+    '''</remarks>
+    Protected WithEvents chkexercise As Global.System.Web.UI.HtmlControls.HtmlInputCheckBox
+
+    '''<summary>
+    '''txtexercise control.
+    '''</summary>
+    '''<remarks>
+    '''Auto-generated field.
+    '''To modify move field declaration from designer file to code-behind file.
+    '''</remarks>
+    Protected WithEvents txtexercise As Global.System.Web.UI.HtmlControls.HtmlTextArea
+
+    '''<summary>
+    '''chkCoitus control.
+    '''</summary>
+    '''<remarks>
+    '''Auto-generated field.
+    '''To modify move field declaration from designer file to code-behind file.
+    '''</remarks>
+    Protected WithEvents chkCoitus As Global.System.Web.UI.HtmlControls.HtmlInputCheckBox
+
+    '''<summary>
+    '''txtCoitus control.
+    '''</summary>
+    '''<remarks>
+    '''Auto-generated field.
+    '''To modify move field declaration from designer file to code-behind file.
+    '''</remarks>
+    Protected WithEvents txtCoitus As Global.System.Web.UI.HtmlControls.HtmlTextArea
+
+    '''<summary>
+    '''chkRest control.
+    '''</summary>
+    '''<remarks>
+    '''Auto-generated field.
+    '''To modify move field declaration from designer file to code-behind file.
+    '''</remarks>
+    Protected WithEvents chkRest As Global.System.Web.UI.HtmlControls.HtmlInputCheckBox
+
+    '''<summary>
+    '''txtRest control.
+    '''</summary>
+    '''<remarks>
+    '''Auto-generated field.
+    '''To modify move field declaration from designer file to code-behind file.
+    '''</remarks>
+    Protected WithEvents txtRest As Global.System.Web.UI.HtmlControls.HtmlTextArea
+
+    '''<summary>
+    '''chkTravel control.
+    '''</summary>
+    '''<remarks>
+    '''Auto-generated field.
+    '''To modify move field declaration from designer file to code-behind file.
+    '''</remarks>
+    Protected WithEvents chkTravel As Global.System.Web.UI.HtmlControls.HtmlInputCheckBox
+
+    '''<summary>
+    '''txtTravel control.
+    '''</summary>
+    '''<remarks>
+    '''Auto-generated field.
+    '''To modify move field declaration from designer file to code-behind file.
+    '''</remarks>
+    Protected WithEvents txtTravel As Global.System.Web.UI.HtmlControls.HtmlTextArea
+
+    '''<summary>
+    '''chkPremature control.
+    '''</summary>
+    '''<remarks>
+    '''Auto-generated field.
+    '''To modify move field declaration from designer file to code-behind file.
+    '''</remarks>
+    Protected WithEvents chkPremature As Global.System.Web.UI.HtmlControls.HtmlInputCheckBox
+
+    '''<summary>
+    '''txtpremature control.
+    '''</summary>
+    '''<remarks>
+    '''Auto-generated field.
+    '''To modify move field declaration from designer file to code-behind file.
+    '''</remarks>
+    Protected WithEvents txtpremature As Global.System.Web.UI.HtmlControls.HtmlTextArea
+
+    '''<summary>
+    '''chkPregComplications control.
+    '''</summary>
+    '''<remarks>
+    '''Auto-generated field.
+    '''To modify move field declaration from designer file to code-behind file.
+    '''</remarks>
+    Protected WithEvents chkPregComplications As Global.System.Web.UI.HtmlControls.HtmlInputCheckBox
+
+    '''<summary>
+    '''txtComplications control.
+    '''</summary>
+    '''<remarks>
+    '''Auto-generated field.
+    '''To modify move field declaration from designer file to code-behind file.
+    '''</remarks>
+    Protected WithEvents txtComplications As Global.System.Web.UI.HtmlControls.HtmlTextArea
+
+    '''<summary>
+    '''chkprenatalclass control.
+    '''</summary>
+    '''<remarks>
+    '''Auto-generated field.
+    '''To modify move field declaration from designer file to code-behind file.
+    '''</remarks>
+    Protected WithEvents chkprenatalclass As Global.System.Web.UI.HtmlControls.HtmlInputCheckBox
+
+    '''<summary>
+    '''txtprenatalclasses control.
+    '''</summary>
+    '''<remarks>
+    '''Auto-generated field.
+    '''To modify move field declaration from designer file to code-behind file.
+    '''</remarks>
+    Protected WithEvents txtprenatalclasses As Global.System.Web.UI.HtmlControls.HtmlTextArea
+
+    '''<summary>
+    '''chkdentalcare control.
+    '''</summary>
+    '''<remarks>
+    '''Auto-generated field.
+    '''To modify move field declaration from designer file to code-behind file.
+    '''</remarks>
+    Protected WithEvents chkdentalcare As Global.System.Web.UI.HtmlControls.HtmlInputCheckBox
+
+    '''<summary>
+    '''txtDentalCare control.
+    '''</summary>
+    '''<remarks>
+    '''Auto-generated field.
+    '''To modify move field declaration from designer file to code-behind file.
+    '''</remarks>
+    Protected WithEvents txtDentalCare As Global.System.Web.UI.HtmlControls.HtmlTextArea
+
+    '''<summary>
+    '''chkBrestfeeding control.
+    '''</summary>
+    '''<remarks>
+    '''Auto-generated field.
+    '''To modify move field declaration from designer file to code-behind file.
+    '''</remarks>
+    Protected WithEvents chkBrestfeeding As Global.System.Web.UI.HtmlControls.HtmlInputCheckBox
+
+    '''<summary>
+    '''txtBreastfeed control.
+    '''</summary>
+    '''<remarks>
+    '''Auto-generated field.
+    '''To modify move field declaration from designer file to code-behind file.
+    '''</remarks>
+    Protected WithEvents txtBreastfeed As Global.System.Web.UI.HtmlControls.HtmlTextArea
+
+    '''<summary>
+    '''chkNutrition control.
+    '''</summary>
+    '''<remarks>
+    '''Auto-generated field.
+    '''To modify move field declaration from designer file to code-behind file.
+    '''</remarks>
+    Protected WithEvents chkNutrition As Global.System.Web.UI.HtmlControls.HtmlInputCheckBox
+
+    '''<summary>
+    '''txtNutrition control.
+    '''</summary>
+    '''<remarks>
+    '''Auto-generated field.
+    '''To modify move field declaration from designer file to code-behind file.
+    '''</remarks>
+    Protected WithEvents txtNutrition As Global.System.Web.UI.HtmlControls.HtmlTextArea
+
+    '''<summary>
+    '''chkDiet control.
+    '''</summary>
+    '''<remarks>
+    '''Auto-generated field.
+    '''To modify move field declaration from designer file to code-behind file.
+    '''</remarks>
+    Protected WithEvents chkDiet As Global.System.Web.UI.HtmlControls.HtmlInputCheckBox
+
+    '''<summary>
+    '''txtDiet control.
+    '''</summary>
+    '''<remarks>
+    '''Auto-generated field.
+    '''To modify move field declaration from designer file to code-behind file.
+    '''</remarks>
+    Protected WithEvents txtDiet As Global.System.Web.UI.HtmlControls.HtmlTextArea
+
+    '''<summary>
+    '''chkBreastCare control.
+    '''</summary>
+    '''<remarks>
+    '''Auto-generated field.
+    '''To modify move field declaration from designer file to code-behind file.
+    '''</remarks>
+    Protected WithEvents chkBreastCare As Global.System.Web.UI.HtmlControls.HtmlInputCheckBox
+
+    '''<summary>
+    '''txtBreastCare control.
+    '''</summary>
+    '''<remarks>
+    '''Auto-generated field.
+    '''To modify move field declaration from designer file to code-behind file.
+    '''</remarks>
+    Protected WithEvents txtBreastCare As Global.System.Web.UI.HtmlControls.HtmlTextArea
+
+    '''<summary>
+    '''chkFMCounts control.
+    '''</summary>
+    '''<remarks>
+    '''Auto-generated field.
+    '''To modify move field declaration from designer file to code-behind file.
+    '''</remarks>
+    Protected WithEvents chkFMCounts As Global.System.Web.UI.HtmlControls.HtmlInputCheckBox
+
+    '''<summary>
+    '''txtFMcount control.
+    '''</summary>
+    '''<remarks>
+    '''Auto-generated field.
+    '''To modify move field declaration from designer file to code-behind file.
+    '''</remarks>
+    Protected WithEvents txtFMcount As Global.System.Web.UI.HtmlControls.HtmlTextArea
+
+    '''<summary>
+    '''chkPainRelief control.
+    '''</summary>
+    '''<remarks>
+    '''Auto-generated field.
+    '''To modify move field declaration from designer file to code-behind file.
+    '''</remarks>
+    Protected WithEvents chkPainRelief As Global.System.Web.UI.HtmlControls.HtmlInputCheckBox
+
+    '''<summary>
+    '''txtPainRelief control.
+    '''</summary>
+    '''<remarks>
+    '''Auto-generated field.
+    '''To modify move field declaration from designer file to code-behind file.
+    '''</remarks>
+    Protected WithEvents txtPainRelief As Global.System.Web.UI.HtmlControls.HtmlTextArea
+
+    '''<summary>
+    '''chkDeliveryType control.
+    '''</summary>
+    '''<remarks>
+    '''Auto-generated field.
+    '''To modify move field declaration from designer file to code-behind file.
+    '''</remarks>
+    Protected WithEvents chkDeliveryType As Global.System.Web.UI.HtmlControls.HtmlInputCheckBox
+
+    '''<summary>
+    '''txtDeliveryType control.
+    '''</summary>
+    '''<remarks>
+    '''Auto-generated field.
+    '''To modify move field declaration from designer file to code-behind file.
+    '''</remarks>
+    Protected WithEvents txtDeliveryType As Global.System.Web.UI.HtmlControls.HtmlTextArea
+
+    '''<summary>
+    '''chkLabourSupport control.
+    '''</summary>
+    '''<remarks>
+    '''Auto-generated field.
+    '''To modify move field declaration from designer file to code-behind file.
+    '''</remarks>
+    Protected WithEvents chkLabourSupport As Global.System.Web.UI.HtmlControls.HtmlInputCheckBox
+
+    '''<summary>
+    '''txtLabourSupport control.
+    '''</summary>
+    '''<remarks>
+    '''Auto-generated field.
+    '''To modify move field declaration from designer file to code-behind file.
+    '''</remarks>
+    Protected WithEvents txtLabourSupport As Global.System.Web.UI.HtmlControls.HtmlTextArea
+
+    '''<summary>
+    '''chkEarlydischarge control.
+    '''</summary>
+    '''<remarks>
+    '''Auto-generated field.
+    '''To modify move field declaration from designer file to code-behind file.
+    '''</remarks>
+    Protected WithEvents chkEarlydischarge As Global.System.Web.UI.HtmlControls.HtmlInputCheckBox
+
+    '''<summary>
+    '''txtEarlydischarge control.
+    '''</summary>
+    '''<remarks>
+    '''Auto-generated field.
+    '''To modify move field declaration from designer file to code-behind file.
+    '''</remarks>
+    Protected WithEvents txtEarlydischarge As Global.System.Web.UI.HtmlControls.HtmlTextArea
+
+    '''<summary>
+    '''chkRoomin control.
+    '''</summary>
+    '''<remarks>
+    '''Auto-generated field.
+    '''To modify move field declaration from designer file to code-behind file.
+    '''</remarks>
+    Protected WithEvents chkRoomin As Global.System.Web.UI.HtmlControls.HtmlInputCheckBox
+
+    '''<summary>
+    '''txtRoomin control.
+    '''</summary>
+    '''<remarks>
+    '''Auto-generated field.
+    '''To modify move field declaration from designer file to code-behind file.
+    '''</remarks>
+    Protected WithEvents txtRoomin As Global.System.Web.UI.HtmlControls.HtmlTextArea
+
+    '''<summary>
+    '''chkRiskIVD control.
+    '''</summary>
+    '''<remarks>
+    '''Auto-generated field.
+    '''To modify move field declaration from designer file to code-behind file.
+    '''</remarks>
+    Protected WithEvents chkRiskIVD As Global.System.Web.UI.HtmlControls.HtmlInputCheckBox
+
+    '''<summary>
+    '''txtRiskIVD control.
+    '''</summary>
+    '''<remarks>
+    '''Auto-generated field.
+    '''To modify move field declaration from designer file to code-behind file.
+    '''</remarks>
+    Protected WithEvents txtRiskIVD As Global.System.Web.UI.HtmlControls.HtmlTextArea
+
+    <System.Diagnostics.DebuggerNonUserCode()>
+    Private Function __BuildControltxtworkplan() As HtmlTextArea
+        Dim result As HtmlTextArea
+        Dim ctrl As New HtmlTextArea()
+        txtworkplan = ctrl
+        ctrl.TemplateControl = Me
+        ctrl.Disabled = True
+        ctrl.ID = "txtworkplan"
+        CType(ctrl, IAttributeAccessor).SetAttribute("class", "clstextarea")
+        CType(ctrl, IAttributeAccessor).SetAttribute("style", "width: 97%;")
+        CType(ctrl, IAttributeAccessor).SetAttribute("maxlength", "70")
+        result = ctrl
+        Return result
+    End Function
+
+    <System.Diagnostics.DebuggerNonUserCode()>
+    Private Function __BuildControlchkexercise() As HtmlInputCheckBox
+        Dim result As HtmlInputCheckBox
+        Dim ctrl As New HtmlInputCheckBox()
+        chkexercise = ctrl
+        ctrl.TemplateControl = Me
+        CType(ctrl, IAttributeAccessor).SetAttribute("type", "checkbox")
+        ctrl.ID = "chkexercise"
+        CType(ctrl, IAttributeAccessor).SetAttribute("class", "clscheckbox")
+        result = ctrl
+        Return result
+    End Function
+
+    <System.Diagnostics.DebuggerNonUserCode()>
+    Private Function __BuildControltxtexercise() As HtmlTextArea
+        Dim result As HtmlTextArea
+        Dim ctrl As New HtmlTextArea()
+        txtexercise = ctrl
+        ctrl.TemplateControl = Me
+        ctrl.Disabled = True
+        ctrl.ID = "txtexercise"
+        CType(ctrl, IAttributeAccessor).SetAttribute("class", "clstextarea")
+        CType(ctrl, IAttributeAccessor).SetAttribute("style", "width: 97%;")
+        CType(ctrl, IAttributeAccessor).SetAttribute("maxlength", "70")
+        result = ctrl
+        Return result
+    End Function
+
+    <System.Diagnostics.DebuggerNonUserCode()>
+    Private Function __BuildControlchkCoitus() As HtmlInputCheckBox
+        Dim result As HtmlInputCheckBox
+        Dim ctrl As New HtmlInputCheckBox()
+        chkCoitus = ctrl
+        ctrl.TemplateControl = Me
+        CType(ctrl, IAttributeAccessor).SetAttribute("type", "checkbox")
+        ctrl.ID = "chkCoitus"
+        CType(ctrl, IAttributeAccessor).SetAttribute("class", "clscheckbox")
+        result = ctrl
+        Return result
+    End Function
+
+    <System.Diagnostics.DebuggerNonUserCode()>
+    Private Function __BuildControltxtCoitus() As HtmlTextArea
+        Dim result As HtmlTextArea
+        Dim ctrl As New HtmlTextArea()
+        txtCoitus = ctrl
+        ctrl.TemplateControl = Me
+        ctrl.Disabled = True
+        ctrl.ID = "txtCoitus"
+        CType(ctrl, IAttributeAccessor).SetAttribute("class", "clstextarea")
+        CType(ctrl, IAttributeAccessor).SetAttribute("style", "width: 97%;")
+        CType(ctrl, IAttributeAccessor).SetAttribute("maxlength", "70")
+        result = ctrl
+        Return result
+    End Function
+
+    <System.Diagnostics.DebuggerNonUserCode()>
+    Private Function __BuildControlchkRest() As HtmlInputCheckBox
+        Dim result As HtmlInputCheckBox
+        Dim ctrl As New HtmlInputCheckBox()
+        chkRest = ctrl
+        ctrl.TemplateControl = Me
+        CType(ctrl, IAttributeAccessor).SetAttribute("type", "checkbox")
+        ctrl.ID = "chkRest"
+        CType(ctrl, IAttributeAccessor).SetAttribute("class", "clscheckbox")
+        result = ctrl
+        Return result
+    End Function
+
+    <System.Diagnostics.DebuggerNonUserCode()>
+    Private Function __BuildControltxtRest() As HtmlTextArea
+        Dim result As HtmlTextArea
+        Dim ctrl As New HtmlTextArea()
+        txtRest = ctrl
+        ctrl.TemplateControl = Me
+        ctrl.Disabled = True
+        ctrl.ID = "txtRest"
+        CType(ctrl, IAttributeAccessor).SetAttribute("class", "clstextarea")
+        CType(ctrl, IAttributeAccessor).SetAttribute("style", "width: 97%;")
+        CType(ctrl, IAttributeAccessor).SetAttribute("maxlength", "70")
+        result = ctrl
+        Return result
+    End Function
+
+    <System.Diagnostics.DebuggerNonUserCode()>
+    Private Function __BuildControlchkTravel() As HtmlInputCheckBox
+        Dim result As HtmlInputCheckBox
+        Dim ctrl As New HtmlInputCheckBox()
+        chkTravel = ctrl
+        ctrl.TemplateControl = Me
+        CType(ctrl, IAttributeAccessor).SetAttribute("type", "checkbox")
+        ctrl.ID = "chkTravel"
+        CType(ctrl, IAttributeAccessor).SetAttribute("class", "clscheckbox")
+        result = ctrl
+        Return result
+    End Function
+
+    <System.Diagnostics.DebuggerNonUserCode()>
+    Private Function __BuildControltxtTravel() As HtmlTextArea
+        Dim result As HtmlTextArea
+        Dim ctrl As New HtmlTextArea()
+        txtTravel = ctrl
+        ctrl.TemplateControl = Me
+        ctrl.Disabled = True
+        ctrl.ID = "txtTravel"
+        CType(ctrl, IAttributeAccessor).SetAttribute("class", "clstextarea")
+        CType(ctrl, IAttributeAccessor).SetAttribute("style", "width: 97%;")
+        CType(ctrl, IAttributeAccessor).SetAttribute("maxlength", "70")
+        result = ctrl
+        Return result
+    End Function
+
+    <System.Diagnostics.DebuggerNonUserCode()>
+    Private Function __BuildControlchkPremature() As HtmlInputCheckBox
+        Dim result As HtmlInputCheckBox
+        Dim ctrl As New HtmlInputCheckBox()
+        chkPremature = ctrl
+        ctrl.TemplateControl = Me
+        CType(ctrl, IAttributeAccessor).SetAttribute("type", "checkbox")
+        ctrl.ID = "chkPremature"
+        CType(ctrl, IAttributeAccessor).SetAttribute("class", "clscheckbox")
+        result = ctrl
+        Return result
+    End Function
+
+    <System.Diagnostics.DebuggerNonUserCode()>
+    Private Function __BuildControltxtpremature() As HtmlTextArea
+        Dim result As HtmlTextArea
+        Dim ctrl As New HtmlTextArea()
+        txtpremature = ctrl
+        ctrl.TemplateControl = Me
+        ctrl.Disabled = True
+        ctrl.ID = "txtpremature"
+        CType(ctrl, IAttributeAccessor).SetAttribute("class", "clstextarea")
+        CType(ctrl, IAttributeAccessor).SetAttribute("style", "width:97%;")
+        CType(ctrl, IAttributeAccessor).SetAttribute("maxlength", "70")
+        result = ctrl
+        Return result
+    End Function
+
+    <System.Diagnostics.DebuggerNonUserCode()>
+    Private Function __BuildControlchkPregComplications() As HtmlInputCheckBox
+        Dim result As HtmlInputCheckBox
+        Dim ctrl As New HtmlInputCheckBox()
+        chkPregComplications = ctrl
+        ctrl.TemplateControl = Me
+        CType(ctrl, IAttributeAccessor).SetAttribute("type", "checkbox")
+        ctrl.ID = "chkPregComplications"
+        CType(ctrl, IAttributeAccessor).SetAttribute("class", "clscheckbox")
+        result = ctrl
+        Return result
+    End Function
+
+    <System.Diagnostics.DebuggerNonUserCode()>
+    Private Function __BuildControltxtComplications() As HtmlTextArea
+        Dim result As HtmlTextArea
+        Dim ctrl As New HtmlTextArea()
+        txtComplications = ctrl
+        ctrl.TemplateControl = Me
+        ctrl.Disabled = True
+        ctrl.ID = "txtComplications"
+        CType(ctrl, IAttributeAccessor).SetAttribute("class", "clstextarea")
+        CType(ctrl, IAttributeAccessor).SetAttribute("style", "width:97%;")
+        CType(ctrl, IAttributeAccessor).SetAttribute("maxlength", "3000")
+        result = ctrl
+        Return result
+    End Function
+
+    <System.Diagnostics.DebuggerNonUserCode()>
+    Private Function __BuildControlchkprenatalclass() As HtmlInputCheckBox
+        Dim result As HtmlInputCheckBox
+        Dim ctrl As New HtmlInputCheckBox()
+        chkprenatalclass = ctrl
+        ctrl.TemplateControl = Me
+        CType(ctrl, IAttributeAccessor).SetAttribute("type", "checkbox")
+        ctrl.ID = "chkprenatalclass"
+        CType(ctrl, IAttributeAccessor).SetAttribute("class", "clscheckbox")
+        result = ctrl
+        Return result
+    End Function
+
+    <System.Diagnostics.DebuggerNonUserCode()>
+    Private Function __BuildControltxtprenatalclasses() As HtmlTextArea
+        Dim result As HtmlTextArea
+        Dim ctrl As New HtmlTextArea()
+        txtprenatalclasses = ctrl
+        ctrl.TemplateControl = Me
+        ctrl.Disabled = True
+        ctrl.ID = "txtprenatalclasses"
+        CType(ctrl, IAttributeAccessor).SetAttribute("class", "clstextarea")
+        CType(ctrl, IAttributeAccessor).SetAttribute("style", "width:97%;")
+        CType(ctrl, IAttributeAccessor).SetAttribute("maxlength", "70")
+        result = ctrl
+        Return result
+    End Function
+
+    <System.Diagnostics.DebuggerNonUserCode()>
+    Private Function __BuildControlchkdentalcare() As HtmlInputCheckBox
+        Dim result As HtmlInputCheckBox
+        Dim ctrl As New HtmlInputCheckBox()
+        chkdentalcare = ctrl
+        ctrl.TemplateControl = Me
+        CType(ctrl, IAttributeAccessor).SetAttribute("type", "checkbox")
+        ctrl.ID = "chkdentalcare"
+        CType(ctrl, IAttributeAccessor).SetAttribute("class", "clscheckbox")
+        result = ctrl
+        Return result
+    End Function
+
+    <System.Diagnostics.DebuggerNonUserCode()>
+    Private Function __BuildControltxtDentalCare() As HtmlTextArea
+        Dim result As HtmlTextArea
+        Dim ctrl As New HtmlTextArea()
+        txtDentalCare = ctrl
+        ctrl.TemplateControl = Me
+        ctrl.Disabled = True
+        ctrl.ID = "txtDentalCare"
+        CType(ctrl, IAttributeAccessor).SetAttribute("class", "clstextarea")
+        CType(ctrl, IAttributeAccessor).SetAttribute("style", "width:97%;")
+        CType(ctrl, IAttributeAccessor).SetAttribute("maxlength", "70")
+        result = ctrl
+        Return result
+    End Function
+
+    <System.Diagnostics.DebuggerNonUserCode()>
+    Private Function __BuildControlchkBrestfeeding() As HtmlInputCheckBox
+        Dim result As HtmlInputCheckBox
+        Dim ctrl As New HtmlInputCheckBox()
+        chkBrestfeeding = ctrl
+        ctrl.TemplateControl = Me
+        CType(ctrl, IAttributeAccessor).SetAttribute("type", "checkbox")
+        ctrl.ID = "chkBrestfeeding"
+        CType(ctrl, IAttributeAccessor).SetAttribute("class", "clscheckbox")
+        result = ctrl
+        Return result
+    End Function
+
+    <System.Diagnostics.DebuggerNonUserCode()>
+    Private Function __BuildControltxtBreastfeed() As HtmlTextArea
+        Dim result As HtmlTextArea
+        Dim ctrl As New HtmlTextArea()
+        txtBreastfeed = ctrl
+        ctrl.TemplateControl = Me
+        ctrl.Disabled = True
+        ctrl.ID = "txtBreastfeed"
+        CType(ctrl, IAttributeAccessor).SetAttribute("class", "clstextarea")
+        CType(ctrl, IAttributeAccessor).SetAttribute("style", "width:97%;")
+        CType(ctrl, IAttributeAccessor).SetAttribute("maxlength", "70")
+        result = ctrl
+        Return result
+    End Function
+
+    <System.Diagnostics.DebuggerNonUserCode()>
+    Private Function __BuildControlchkNutrition() As HtmlInputCheckBox
+        Dim result As HtmlInputCheckBox
+        Dim ctrl As New HtmlInputCheckBox()
+        chkNutrition = ctrl
+        ctrl.TemplateControl = Me
+        CType(ctrl, IAttributeAccessor).SetAttribute("type", "checkbox")
+        ctrl.ID = "chkNutrition"
+        CType(ctrl, IAttributeAccessor).SetAttribute("class", "clscheckbox")
+        result = ctrl
+        Return result
+    End Function
+
+    <System.Diagnostics.DebuggerNonUserCode()>
+    Private Function __BuildControltxtNutrition() As HtmlTextArea
+        Dim result As HtmlTextArea
+        Dim ctrl As New HtmlTextArea()
+        txtNutrition = ctrl
+        ctrl.TemplateControl = Me
+        ctrl.Disabled = True
+        ctrl.ID = "txtNutrition"
+        CType(ctrl, IAttributeAccessor).SetAttribute("class", "clstextarea")
+        CType(ctrl, IAttributeAccessor).SetAttribute("style", "width:97%;")
+        CType(ctrl, IAttributeAccessor).SetAttribute("maxlength", "70")
+        result = ctrl
+        Return result
+    End Function
+
+    <System.Diagnostics.DebuggerNonUserCode()>
+    Private Function __BuildControlchkDiet() As HtmlInputCheckBox
+        Dim result As HtmlInputCheckBox
+        Dim ctrl As New HtmlInputCheckBox()
+        chkDiet = ctrl
+        ctrl.TemplateControl = Me
+        CType(ctrl, IAttributeAccessor).SetAttribute("type", "checkbox")
+        ctrl.ID = "chkDiet"
+        CType(ctrl, IAttributeAccessor).SetAttribute("class", "clscheckbox")
+        result = ctrl
+        Return result
+    End Function
+
+    <System.Diagnostics.DebuggerNonUserCode()>
+    Private Function __BuildControltxtDiet() As HtmlTextArea
+        Dim result As HtmlTextArea
+        Dim ctrl As New HtmlTextArea()
+        txtDiet = ctrl
+        ctrl.TemplateControl = Me
+        ctrl.Disabled = True
+        ctrl.ID = "txtDiet"
+        CType(ctrl, IAttributeAccessor).SetAttribute("class", "clstextarea")
+        CType(ctrl, IAttributeAccessor).SetAttribute("style", "width:97%;")
+        CType(ctrl, IAttributeAccessor).SetAttribute("maxlength", "70")
+        result = ctrl
+        Return result
+    End Function
+
+    <System.Diagnostics.DebuggerNonUserCode()>
+    Private Function __BuildControlchkBreastCare() As HtmlInputCheckBox
+        Dim result As HtmlInputCheckBox
+        Dim ctrl As New HtmlInputCheckBox()
+        chkBreastCare = ctrl
+        ctrl.TemplateControl = Me
+        CType(ctrl, IAttributeAccessor).SetAttribute("type", "checkbox")
+        ctrl.ID = "chkBreastCare"
+        CType(ctrl, IAttributeAccessor).SetAttribute("class", "clscheckbox")
+        result = ctrl
+        Return result
+    End Function
+
+    <System.Diagnostics.DebuggerNonUserCode()>
+    Private Function __BuildControltxtBreastCare() As HtmlTextArea
+        Dim result As HtmlTextArea
+        Dim ctrl As New HtmlTextArea()
+        txtBreastCare = ctrl
+        ctrl.TemplateControl = Me
+        ctrl.Disabled = True
+        ctrl.ID = "txtBreastCare"
+        CType(ctrl, IAttributeAccessor).SetAttribute("class", "clstextarea")
+        CType(ctrl, IAttributeAccessor).SetAttribute("style", "width:97%;")
+        CType(ctrl, IAttributeAccessor).SetAttribute("maxlength", "70")
+        result = ctrl
+        Return result
+    End Function
+
+    <System.Diagnostics.DebuggerNonUserCode()>
+    Private Function __BuildControlchkFMCounts() As HtmlInputCheckBox
+        Dim result As HtmlInputCheckBox
+        Dim ctrl As New HtmlInputCheckBox()
+        chkFMCounts = ctrl
+        ctrl.TemplateControl = Me
+        CType(ctrl, IAttributeAccessor).SetAttribute("type", "checkbox")
+        ctrl.ID = "chkFMCounts"
+        CType(ctrl, IAttributeAccessor).SetAttribute("class", "clscheckbox")
+        result = ctrl
+        Return result
+    End Function
+
+    <System.Diagnostics.DebuggerNonUserCode()>
+    Private Function __BuildControltxtFMcount() As HtmlTextArea
+        Dim result As HtmlTextArea
+        Dim ctrl As New HtmlTextArea()
+        txtFMcount = ctrl
+        ctrl.TemplateControl = Me
+        ctrl.Disabled = True
+        ctrl.ID = "txtFMcount"
+        CType(ctrl, IAttributeAccessor).SetAttribute("class", "clstextarea")
+        CType(ctrl, IAttributeAccessor).SetAttribute("style", "width:97%;")
+        CType(ctrl, IAttributeAccessor).SetAttribute("maxlength", "70")
+        result = ctrl
+        Return result
+    End Function
+
+    <System.Diagnostics.DebuggerNonUserCode()>
+    Private Function __BuildControlchkPainRelief() As HtmlInputCheckBox
+        Dim result As HtmlInputCheckBox
+        Dim ctrl As New HtmlInputCheckBox()
+        chkPainRelief = ctrl
+        ctrl.TemplateControl = Me
+        CType(ctrl, IAttributeAccessor).SetAttribute("type", "checkbox")
+        ctrl.ID = "chkPainRelief"
+        CType(ctrl, IAttributeAccessor).SetAttribute("class", "clscheckbox")
+        result = ctrl
+        Return result
+    End Function
+
+    <System.Diagnostics.DebuggerNonUserCode()>
+    Private Function __BuildControltxtPainRelief() As HtmlTextArea
+        Dim result As HtmlTextArea
+        Dim ctrl As New HtmlTextArea()
+        txtPainRelief = ctrl
+        ctrl.TemplateControl = Me
+        ctrl.Disabled = True
+        ctrl.ID = "txtPainRelief"
+        CType(ctrl, IAttributeAccessor).SetAttribute("class", "clstextarea")
+        CType(ctrl, IAttributeAccessor).SetAttribute("style", "width:97%;")
+        CType(ctrl, IAttributeAccessor).SetAttribute("maxlength", "70")
+        result = ctrl
+        Return result
+    End Function
+
+    <System.Diagnostics.DebuggerNonUserCode()>
+    Private Function __BuildControlchkDeliveryType() As HtmlInputCheckBox
+        Dim result As HtmlInputCheckBox
+        Dim ctrl As New HtmlInputCheckBox()
+        chkDeliveryType = ctrl
+        ctrl.TemplateControl = Me
+        CType(ctrl, IAttributeAccessor).SetAttribute("type", "checkbox")
+        ctrl.ID = "chkDeliveryType"
+        CType(ctrl, IAttributeAccessor).SetAttribute("class", "clscheckbox")
+        result = ctrl
+        Return result
+    End Function
+
+    <System.Diagnostics.DebuggerNonUserCode()>
+    Private Function __BuildControltxtDeliveryType() As HtmlTextArea
+        Dim result As HtmlTextArea
+        Dim ctrl As New HtmlTextArea()
+        txtDeliveryType = ctrl
+        ctrl.TemplateControl = Me
+        ctrl.Disabled = True
+        ctrl.ID = "txtDeliveryType"
+        CType(ctrl, IAttributeAccessor).SetAttribute("class", "clstextarea")
+        CType(ctrl, IAttributeAccessor).SetAttribute("style", "width:97%;")
+        CType(ctrl, IAttributeAccessor).SetAttribute("maxlength", "70")
+        result = ctrl
+        Return result
+    End Function
+
+    <System.Diagnostics.DebuggerNonUserCode()>
+    Private Function __BuildControlchkLabourSupport() As HtmlInputCheckBox
+        Dim result As HtmlInputCheckBox
+        Dim ctrl As New HtmlInputCheckBox()
+        chkLabourSupport = ctrl
+        ctrl.TemplateControl = Me
+        CType(ctrl, IAttributeAccessor).SetAttribute("type", "checkbox")
+        ctrl.ID = "chkLabourSupport"
+        CType(ctrl, IAttributeAccessor).SetAttribute("class", "clscheckbox")
+        result = ctrl
+        Return result
+    End Function
+
+    <System.Diagnostics.DebuggerNonUserCode()>
+    Private Function __BuildControltxtLabourSupport() As HtmlTextArea
+        Dim result As HtmlTextArea
+        Dim ctrl As New HtmlTextArea()
+        txtLabourSupport = ctrl
+        ctrl.TemplateControl = Me
+        ctrl.Disabled = True
+        ctrl.ID = "txtLabourSupport"
+        CType(ctrl, IAttributeAccessor).SetAttribute("class", "clstextarea")
+        CType(ctrl, IAttributeAccessor).SetAttribute("style", "width:97%;")
+        CType(ctrl, IAttributeAccessor).SetAttribute("maxlength", "70")
+        Dim parser As IParserAccessor = ctrl
+        parser.AddParsedSubObject(New LiteralControl(" "))
+        result = ctrl
+        Return result
+    End Function
+
+    <System.Diagnostics.DebuggerNonUserCode()>
+    Private Function __BuildControlchkEarlydischarge() As HtmlInputCheckBox
+        Dim result As HtmlInputCheckBox
+        Dim ctrl As New HtmlInputCheckBox()
+        chkEarlydischarge = ctrl
+        ctrl.TemplateControl = Me
+        CType(ctrl, IAttributeAccessor).SetAttribute("type", "checkbox")
+        ctrl.ID = "chkEarlydischarge"
+        CType(ctrl, IAttributeAccessor).SetAttribute("class", "clscheckbox")
+        result = ctrl
+        Return result
+    End Function
+
+    <System.Diagnostics.DebuggerNonUserCode()>
+    Private Function __BuildControltxtEarlydischarge() As HtmlTextArea
+        Dim result As HtmlTextArea
+        Dim ctrl As New HtmlTextArea()
+        txtEarlydischarge = ctrl
+        ctrl.TemplateControl = Me
+        ctrl.Disabled = True
+        ctrl.ID = "txtEarlydischarge"
+        CType(ctrl, IAttributeAccessor).SetAttribute("class", "clstextarea")
+        CType(ctrl, IAttributeAccessor).SetAttribute("style", "width:97%;")
+        CType(ctrl, IAttributeAccessor).SetAttribute("maxlength", "70")
+        result = ctrl
+        Return result
+    End Function
+
+    <System.Diagnostics.DebuggerNonUserCode()>
+    Private Function __BuildControlchkRoomin() As HtmlInputCheckBox
+        Dim result As HtmlInputCheckBox
+        Dim ctrl As New HtmlInputCheckBox()
+        chkRoomin = ctrl
+        ctrl.TemplateControl = Me
+        CType(ctrl, IAttributeAccessor).SetAttribute("type", "checkbox")
+        ctrl.ID = "chkRoomin"
+        CType(ctrl, IAttributeAccessor).SetAttribute("class", "clscheckbox")
+        result = ctrl
+        Return result
+    End Function
+
+    <System.Diagnostics.DebuggerNonUserCode()>
+    Private Function __BuildControltxtRoomin() As HtmlTextArea
+        Dim result As HtmlTextArea
+        Dim ctrl As New HtmlTextArea()
+        txtRoomin = ctrl
+        ctrl.TemplateControl = Me
+        ctrl.Disabled = True
+        ctrl.ID = "txtRoomin"
+        CType(ctrl, IAttributeAccessor).SetAttribute("class", "clstextarea")
+        CType(ctrl, IAttributeAccessor).SetAttribute("style", "width:97%;")
+        CType(ctrl, IAttributeAccessor).SetAttribute("maxlength", "70")
+        result = ctrl
+        Return result
+    End Function
+
+    <System.Diagnostics.DebuggerNonUserCode()>
+    Private Function __BuildControlchkRiskIVD() As HtmlInputCheckBox
+        Dim result As HtmlInputCheckBox
+        Dim ctrl As New HtmlInputCheckBox()
+        chkRiskIVD = ctrl
+        CType(ctrl, IAttributeAccessor).SetAttribute("type", "checkbox")
+        ctrl.ID = "chkRiskIVD"
+        CType(ctrl, IAttributeAccessor).SetAttribute("class", "clscheckbox")
+        result = ctrl
+        Return result
+    End Function
+
+    <System.Diagnostics.DebuggerNonUserCode()>
+    Private Function __BuildControl__control79() As HtmlTableCell
+        Dim result As HtmlTableCell
+        Dim cell As New HtmlTableCell("td")
+        Dim checkBox As HtmlInputCheckBox
+        Dim parser As IParserAccessor = cell
+        parser.AddParsedSubObject(New LiteralControl(vbCrLf & "                                            "))
+        checkBox = __BuildControlchkRiskIVD()
+        parser.AddParsedSubObject(checkBox)
+        result = cell
+        Return result
+    End Function
+
+    <System.Diagnostics.DebuggerNonUserCode()>
+    Private Function __BuildControl__control80() As HtmlTableCell
+        Dim result As HtmlTableCell
+        Dim cell As New HtmlTableCell("td")
+        Dim parser As IParserAccessor = cell
+        parser.AddParsedSubObject(New LiteralControl(vbCrLf & "                                            <label for=""chkRiskIVD"">Risk of IVD</label>"))
+        result = cell
+        Return result
+    End Function
+
+    <System.Diagnostics.DebuggerNonUserCode()>
+    Private Function __BuildControltxtRiskIVD() As HtmlTextArea
+        Dim result As HtmlTextArea
+        Dim ctrl As New HtmlTextArea()
+        txtRiskIVD = ctrl
+        ctrl.Disabled = True
+        ctrl.ID = "txtRiskIVD"
+        CType(ctrl, IAttributeAccessor).SetAttribute("class", "clstextarea")
+        CType(ctrl, IAttributeAccessor).SetAttribute("style", "width:97%;")
+        CType(ctrl, IAttributeAccessor).SetAttribute("maxlength", "70")
+        result = ctrl
+        Return result
+    End Function
+End Class
+End Namespace

@@ -1,0 +1,4 @@
+Partial Public Class EMR_AntenatalNotes
+    Inherits System.Web.UI.Page
+
+End Class
