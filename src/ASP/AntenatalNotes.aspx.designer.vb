@@ -10,6 +10,7 @@ Namespace ASP
     <CompilerGlobalScope()>
     Partial Public Class emr_antenatalnotes_aspx
         Inherits Global.EMR_AntenatalNotes
+        Implements System.Web.SessionState.IRequiresSessionState
 
         Private Shared __initialized As Boolean
         Private Shared __stringResource As Object
