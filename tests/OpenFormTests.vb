@@ -84,12 +84,12 @@ Public Class OpenFormTests
 
     <Fact>
     Public Sub HideColumnsLeavesTheSevenRowsOut()
-        Dim site As Site = Site.SignedIn()
+        Dim browser As Site = Site.SignedIn()
         Dim rows() As String = {"trMaturity", "trDoppler", "trEctopic", "trRatios", "trRiskIVD", "trCircumcision", "trOthers"}
         Dim patient As String = Site.NewPatient()
 
-        Dim hidden As String = site.Open(Site.Address(patient, extra:="&Type=HIDECOLUMNS")).Html
-        Dim shown As String = site.Open(Site.Address(patient)).Html
+        Dim hidden As String = browser.Open(Site.Address(patient, extra:="&Type=HIDECOLUMNS")).Html
+        Dim shown As String = browser.Open(Site.Address(patient)).Html
 
         For Each row As String In rows
             Assert.DoesNotContain("id=""" & row & """", hidden)
