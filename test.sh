@@ -3,4 +3,6 @@
 set -euo pipefail
 root=$(cd "$(dirname "$0")" && pwd)
 "$root/run.sh"
-dotnet test "$root/tests/AntenatalNotes.Tests.vbproj" -nologo
+dotnet test "$root/tests/AntenatalNotes.Tests.vbproj" -nologo | tee "$root/.run/test.log"
+# The runner's summary as a plain closing line: "tests: N passed, N failed".
+grep -E '^(Passed|Failed)!' "$root/.run/test.log" | tail -1 | sed -E 's/.*Failed: +([0-9]+), Passed: +([0-9]+).*/tests: \2 passed, \1 failed/'
