@@ -215,9 +215,10 @@ Partial Class EMR_AntenatalNotes
 
 
                         dRow = dtPregDetail.NewRow()
-                        ' Kept rows are renumbered from 1, including hidden removed ones. For
+                        ' Unsaved rows are renumbered on from the row before them; saved rows,
+                        ' hidden removed ones included, keep the serial they are stored under. For
                         ' example, deleting unsaved row 2 of three gives serials 1 and 2.
-                        ItemSlNo = ItemSlNo + 1
+                        ItemSlNo = If(CType(objrpt.Items(i).FindControl("hidSaved"), HtmlInputHidden).Value = "T", CInt(CType(objrpt.Items(i).FindControl("hidItemSlno"), HtmlInputHidden).Value), ItemSlNo + 1)
                         dRow("PP_SLNO") = ItemSlNo
                         dRow("PP_YEAR") = CType(objrpt.Items(i).FindControl("hidYear"), HtmlInputHidden).Value
                         dRow("PP_GENDER") = CType(objrpt.Items(i).FindControl("hidGender"), HtmlInputHidden).Value

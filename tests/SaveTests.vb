@@ -16,7 +16,7 @@ Public Class SaveTests
         Dim form As Form = browser.Open(Site.Address(patient))
         form.Set("rptPregDetail$ctl01$txtfooteryear", "2020").Set("rptPregDetail$ctl01$txtfootergender", "M")
         form = form.Post(form.Buttons("imgAdd").Single(), image:=True)
-        form.Set("txtLMP", Day(-60)).Set("txtEstimated", Day(220)).Set("txtMenstrualHistory", "Cycles of 28 days").Set("txtGravida", "G1")
+        form.Set("txtLMP", Day(-60)).Set("txtEstimated", Day(220)).Set("txtMenstrualHistory", "Cycles of 28 days, mother's account").Set("txtGravida", "G1")
         form.Set("chkSmoking", "on").Set("txtSmoking", "Two a day").Set("rbtnlMenstrualBleeding", "Y").Set("cmb_bloodgroup", "3")
         form.Set("txtphyexmdate", Day(0)).Set("chkUS", "on").Set("txtUS", Day(218)).Set("txtlivebirth", "2")
 
@@ -24,7 +24,7 @@ Public Class SaveTests
 
         Assert.Contains("ShowError('Info','Data Saved Successfully');", saved.Html)
         Dim reopened As Form = browser.Open(Site.Address(patient))
-        Assert.Equal("Cycles of 28 days", reopened.Value("txtMenstrualHistory"))
+        Assert.Equal("Cycles of 28 days, mother's account", reopened.Value("txtMenstrualHistory"))
         Assert.Equal("G1", reopened.Value("txtGravida"))
         Assert.Equal("2", reopened.Value("txtlivebirth"))
         Assert.Equal("on", reopened.Value("chkSmoking"))
@@ -56,6 +56,17 @@ Public Class SaveTests
 
         Assert.Contains("ShowError('Warning','" & warning & "');", answer.Html)
         Assert.Equal(0, Count("antenatal_notes", patient))
+    End Sub
+
+    ''' <summary>A visit with no patient number cannot be stored: the page says so.</summary>
+    <Fact>
+    Public Sub FailedSaveIsReported()
+        Dim form As Form = Site.SignedIn().Open("/EMR/AntenatalNotes.aspx?VisitNo=77&DoCode=D01&VisitDate=" & Site.Today)
+
+        Dim answer As Form = form.Set("txtLMP", Day(-20)).Set("txtEstimated", Day(260)).Post("btSave")
+
+        Assert.Contains("ShowError('Error','Failed to save!.');", answer.Html)
+        Assert.Equal(0L, CLng(Site.Sql("SELECT count(*) FROM op_consultation WHERE visit_slno = '77'")))
     End Sub
 
     ''' <summary>An earlier course whose due date is still ahead: a new course needs the confirmation, then starts at this consultation.</summary>
@@ -107,6 +118,19 @@ Public Class SaveTests
         Assert.Contains("Data Saved Successfully", saved.Html)
         Assert.Equal("2018", Assert.Single(saved.Rows())("hidYear"))
         Assert.Equal("2018", CStr(Site.Sql("SELECT string_agg(pp_year, ',') FROM prev_pregnancy WHERE pt_no = $1", patient)))
+    End Sub
+
+    ''' <summary>Saved rows keep their serials when another row is deleted, so the save removes and keeps the right rows.</summary>
+    <Fact>
+    Public Sub SavedRowsKeepTheirSerialsWhenARowIsDeleted()
+        Dim patient As String = Site.NewPatient()
+        Site.Sql("INSERT INTO prev_pregnancy (pt_no, pp_slno, pp_year, opn_key) VALUES ($1, 2, '2015', 0), ($1, 3, '2018', 0)", patient)
+        Dim form As Form = Site.SignedIn().Open(Site.Address(patient))
+        form = form.Post(form.Buttons("imgDelete")(0), image:=True)
+
+        form.Set("txtLMP", Day(-20)).Set("txtEstimated", Day(260)).Post("btSave")
+
+        Assert.Equal("3:2018", CStr(Site.Sql("SELECT string_agg(pp_slno || ':' || pp_year, ',') FROM prev_pregnancy WHERE pt_no = $1", patient)))
     End Sub
 
 End Class
