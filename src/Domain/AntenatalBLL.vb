@@ -9,17 +9,14 @@ Namespace Cylaza.Mediware.CAS.Domain
         ''' <summary>
         ''' The patient's antenatal records, newest first, each with the columns of its consultation's
         ''' record. Bounds of Date.MinValue (Nothing) are open; category "OBSTETRICS" keeps the
-        ''' obstetric records, "" keeps all; an opnKey above 0 or a doctor code keeps that
-        ''' consultation's or that doctor's records.
+        ''' obstetric records, "" keeps all. The page passes opnKey 0 and doctorCode "": they select nothing.
         ''' </summary>
         Public Function LoadAntenatalNotes(ByVal opnKey As Integer, ByVal ptNo As String, ByVal doctorCode As String, ByVal fromDate As Date, ByVal toDate As Date, ByVal category As String) As DataTable
             Dim sql As String = "SELECT a.* FROM antenatal_notes a JOIN op_consultation c ON c.opn_key = a.opn_key WHERE c.pt_no = @p0"
-            If opnKey > 0 Then sql &= " AND a.opn_key = @p1"
-            If doctorCode <> "" Then sql &= " AND c.doctor_code = @p2"
-            If fromDate <> Date.MinValue Then sql &= " AND c.visit_date >= @p3"
-            If toDate <> Date.MinValue Then sql &= " AND c.visit_date <= @p4"
+            If fromDate <> Date.MinValue Then sql &= " AND c.visit_date >= @p1"
+            If toDate <> Date.MinValue Then sql &= " AND c.visit_date <= @p2"
             If category = "OBSTETRICS" Then sql &= " AND a.anc_obstetrics = 'Y'"
-            Return Query(sql & " ORDER BY c.visit_date DESC, a.opn_key DESC", ptNo, opnKey, doctorCode, fromDate, toDate)
+            Return Query(sql & " ORDER BY c.visit_date DESC, a.opn_key DESC", ptNo, fromDate, toDate)
         End Function
 
         ''' <summary>
