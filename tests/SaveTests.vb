@@ -5,8 +5,9 @@ Public Class SaveTests
         Return Date.Today.AddDays(offset).ToString("dd/MM/yyyy", Globalization.CultureInfo.InvariantCulture)
     End Function
 
-    Private Shared Function Count(table As String, patient As String) As Long
-        Return CLng(Site.Sql("SELECT count(*) FROM " & table & " WHERE " & If(table = "antenatal_notes", "opn_key IN (SELECT opn_key FROM op_consultation WHERE pt_no = $1)", "pt_no = $1"), patient))
+    ''' <summary>How many antenatal records the patient has.</summary>
+    Private Shared Function Records(patient As String) As Long
+        Return CLng(Site.Sql("SELECT count(*) FROM antenatal_notes WHERE opn_key IN (SELECT opn_key FROM op_consultation WHERE pt_no = $1)", patient))
     End Function
 
     <Fact>
@@ -55,7 +56,7 @@ Public Class SaveTests
         Dim answer As Form = form.Set("txtLMP", lmp).Set("txtEstimated", edd).Post("btSave")
 
         Assert.Contains("ShowError('Warning','" & warning & "');", answer.Html)
-        Assert.Equal(0, Count("antenatal_notes", patient))
+        Assert.Equal(0, Records(patient))
     End Sub
 
     ''' <summary>A visit with no patient number cannot be stored: the page says so.</summary>
@@ -82,7 +83,7 @@ Public Class SaveTests
         Dim asked As Form = form.Post("btSave")
 
         Assert.Contains("ShowDialog('NEW');", asked.Html)
-        Assert.Equal(1, Count("antenatal_notes", patient))
+        Assert.Equal(1, Records(patient))
         Dim saved As Form = asked.Set("hidSaveflag", "T").Post("btSave")
         Assert.Contains("Data Saved Successfully", saved.Html)
         Dim own As Object = Site.Sql("SELECT a.ann_startopnkey = a.opn_key FROM antenatal_notes a JOIN op_consultation c USING (opn_key) WHERE c.pt_no = $1 AND c.visit_slno = '1'", patient)
