@@ -164,7 +164,9 @@ Partial Class EMR_AntenatalNotes
                         End If
                         objantenataldto.lstPrevPreg.Add(objprevDto)
                     Next
-                    If objantebll.SavePrevPregnancies(objopdto, objantenataldto) Then
+                    If Not objantebll.SavePrevPregnancies(objopdto, objantenataldto) Then
+                        RunScript("ShowError('Error','Failed to save!.');", False)
+                        Return
                     End If
                 End If
                 hdnChanged.Value = "0"
@@ -177,6 +179,7 @@ Partial Class EMR_AntenatalNotes
             RunScript("setDatePicker();", False)
         Catch ex As Exception
             objgen.AddToLogFile("Method : " + System.Reflection.MethodBase.GetCurrentMethod().Name + " , Exception: " + ex.Message + " Exception Path : " + System.Web.HttpContext.Current.Request.RawUrl, ex, "", "")
+            RunScript("ShowError('Error','Failed to save!.');", False)
         End Try
     End Sub
 

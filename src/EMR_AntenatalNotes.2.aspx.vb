@@ -651,10 +651,11 @@ Partial Class EMR_AntenatalNotes
             RunScript("setDatePicker();", False)
             RunScript("Initialisedatepick();", False)
         Catch ex As Exception
-            ' The exception is logged and swallowed, so the page still renders with whatever
+            ' The exception is logged and the user is told; the page still renders with whatever
             ' fields were filled before the failure. The log entry holds the method name, the
             ' message and the raw URL.
             GenFunction.AddToLogFile("Method : " & System.Reflection.MethodBase.GetCurrentMethod().Name & " , Exception: " & ex.Message & " Exception Path : " & HttpContext.Current.Request.RawUrl, ex, "", "")
+            RunScript("ShowError('Error','Failed to load!.');", False)
         End Try
     End Sub
 #End Region

@@ -70,6 +70,21 @@ Public Class SaveTests
         Assert.Equal(0L, CLng(Site.Sql("SELECT count(*) FROM op_consultation WHERE visit_slno = '77'")))
     End Sub
 
+    ''' <summary>A grid row that cannot be stored (a birth weight of "3..5") is reported, not shown as saved.</summary>
+    <Fact>
+    Public Sub FailedGridRowSaveIsReported()
+        Dim patient As String = Site.NewPatient()
+        Dim form As Form = Site.SignedIn().Open(Site.Address(patient))
+        form.Set("rptPregDetail$ctl01$txtfooteryear", "2020").Set("rptPregDetail$ctl01$txtfooterbirthweight", "3..5")
+        form = form.Post(form.Buttons("imgAdd").Single(), image:=True)
+
+        Dim answer As Form = form.Set("txtLMP", Day(-20)).Set("txtEstimated", Day(260)).Post("btSave")
+
+        Assert.Contains("ShowError('Error','Failed to save!.');", answer.Html)
+        Assert.DoesNotContain("Data Saved Successfully", answer.Html)
+        Assert.Equal("3..5", Assert.Single(answer.Rows())("hidBirthWt"))
+    End Sub
+
     ''' <summary>An earlier course whose due date is still ahead: a new course needs the confirmation, then starts at this consultation.</summary>
     <Fact>
     Public Sub NewCourseWaitsForTheConfirmation()
