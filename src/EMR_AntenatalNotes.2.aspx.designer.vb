@@ -1,4 +1,0 @@
-Partial Public Class EMR_AntenatalNotes
-    Inherits System.Web.UI.Page
-
-End Class
