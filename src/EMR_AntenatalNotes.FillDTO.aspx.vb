@@ -562,21 +562,18 @@ Partial Public Class EMR_AntenatalNotes
 
         ' Being Shared, this page method has no page instance, so it works only from its argument
         ' and never sees the page's controls.
-        Dim EDD As DateTime
-        Dim ObjANBllPartial As New AntenatalBLL()
+        Dim LMPDate As DateTime
+        Dim ObjANBll As New AntenatalBLL()
         Dim objGenFun As New GenFunction
         Try
-            ' The parsed LMP is held in the variable named EDD, and that value is what GetEDD
-            ' receives.
-            objGenFun.ConvertToDate(LMP, EDD, "dd/MM/yyyy")
-            Dim OnsetDate As DateTime = ObjANBllPartial.GetEDD(EDD)
+            objGenFun.ConvertToDate(LMP, LMPDate, "dd/MM/yyyy")
+            Dim EDD As DateTime = ObjANBll.GetEDD(LMPDate)
             ' For a DateTime, Nothing means DateTime.MinValue, so a MinValue result from GetEDD
             ' falls through and the caller gets Nothing.
-            If OnsetDate <> Nothing Then
+            If EDD <> Nothing Then
                 ' The result uses the same dd/MM/yyyy layout that FillDTO parses, so the returned
                 ' text can be posted back through the date fields as it is.
-                Dim StrOnsetDate As String = objGenFun.GetDateString(OnsetDate, "dd/MM/yyyy")
-                Return StrOnsetDate
+                Return objGenFun.GetDateString(EDD, "dd/MM/yyyy")
             End If
         Catch ex As Exception
             ' Failures are logged with the method name and the request URL, and the caller gets
