@@ -23,8 +23,6 @@ Partial Class EMR_AntenatalNotes
     Protected Sub rptPregDetail_ItemCommand(ByVal source As Object, ByVal e As System.Web.UI.WebControls.RepeaterCommandEventArgs) Handles rptPregDetail.ItemCommand
         Dim arrRowId() As String
         Dim i As Int32
-        Dim gen As New GenFunction
-        Dim currdate As DateTime
 
         ' All columns are untyped strings copied from hidden fields. Saved and Removed hold "T" or
         ' "F". Code below writes "PP_SLNO", which still finds "PP_SLNo" because DataTable column
@@ -47,10 +45,9 @@ Partial Class EMR_AntenatalNotes
         Dim ItemSlNo As Integer = 0
 
 
-        Dim curdt As DateTime = DateTime.Now
         ' Invariant culture keeps the year in Western Gregorian digits whatever the thread
         ' culture, so the comparisons below work.
-        Dim curYear As String = curdt.ToString("yyyy", System.Globalization.CultureInfo.InvariantCulture)
+        Dim curYear As String = DateTime.Now.ToString("yyyy", System.Globalization.CultureInfo.InvariantCulture)
 
         ' Cleared on every command and set to "Y" only after a successful add.
         ViewState("Added") = ""
@@ -59,65 +56,60 @@ Partial Class EMR_AntenatalNotes
 
                 ' The footer is taken as the repeater's last child control, so the template must
                 ' define a footer.
-                Dim copyFooterControl As Control = rptPregDetail.Controls(rptPregDetail.Controls.Count - 1).Controls(0)
+                Dim FooterControl As Control = rptPregDetail.Controls(rptPregDetail.Controls.Count - 1).Controls(0)
 
-                If CType(copyFooterControl.FindControl("txtfooteryear"), HtmlInputText).Value = "" Then
+                If CType(FooterControl.FindControl("txtfooteryear"), HtmlInputText).Value = "" Then
                     RunScript("ShowError('Warning','Year cannot be blank');", False)
-                    CType(copyFooterControl.FindControl("txtfooteryear"), HtmlInputText).Focus()
+                    FooterControl.FindControl("txtfooteryear").Focus()
                     Exit Sub
-                ElseIf CType(copyFooterControl.FindControl("txtfooteryear"), HtmlInputText).Value.Trim().Length < 4 Then
+                ElseIf CType(FooterControl.FindControl("txtfooteryear"), HtmlInputText).Value.Trim().Length < 4 Then
                     RunScript("ShowError('Warning','Enter A Valied Year');", False)
                     Exit Sub
 
-                ElseIf CType(copyFooterControl.FindControl("txtfooteryear"), HtmlInputText).Value > curYear Then
+                ElseIf CType(FooterControl.FindControl("txtfooteryear"), HtmlInputText).Value > curYear Then
                     RunScript("ShowError('Warning','Year Must Be Less Than Current Year');", False)
-                    CType(copyFooterControl.FindControl("txtfooteryear"), HtmlInputText).Focus()
+                    FooterControl.FindControl("txtfooteryear").Focus()
                     Exit Sub
-                ElseIf CType(copyFooterControl.FindControl("txtfooteryear"), HtmlInputText).Value < curYear - 150 Then
+                ElseIf CType(FooterControl.FindControl("txtfooteryear"), HtmlInputText).Value < curYear - 150 Then
                     RunScript("ShowError('Warning','Enter A Valied Year');", False)
-                    CType(copyFooterControl.FindControl("txtfooteryear"), HtmlInputText).Focus()
+                    FooterControl.FindControl("txtfooteryear").Focus()
                     Exit Sub
 
                 Else
-                    gen.ConvertToDate(CType(copyFooterControl.FindControl("txtfooteryear"), HtmlInputText).Value, currdate, "dd/MM/yyyy")
                     ' Gender may be blank. Otherwise only "M", "F", "O" or "T" are accepted, and
                     ' the case must match.
-                    If CType(copyFooterControl.FindControl("txtfootergender"), HtmlInputText).Value = "" Then
+                    If CType(FooterControl.FindControl("txtfootergender"), HtmlInputText).Value = "" Then
 
-                    ElseIf CType(copyFooterControl.FindControl("txtfootergender"), HtmlInputText).Value = "M" Or CType(copyFooterControl.FindControl("txtfootergender"), HtmlInputText).Value = "F" Or CType(copyFooterControl.FindControl("txtfootergender"), HtmlInputText).Value = "O" Or CType(copyFooterControl.FindControl("txtfootergender"), HtmlInputText).Value = "T" Then
+                    ElseIf CType(FooterControl.FindControl("txtfootergender"), HtmlInputText).Value = "M" Or CType(FooterControl.FindControl("txtfootergender"), HtmlInputText).Value = "F" Or CType(FooterControl.FindControl("txtfootergender"), HtmlInputText).Value = "O" Or CType(FooterControl.FindControl("txtfootergender"), HtmlInputText).Value = "T" Then
 
                     Else
                         RunScript("ShowError('Warning','Enter A Valied Gender');", False)
-                        CType(copyFooterControl.FindControl("txtfootergender"), HtmlInputText).Focus()
+                        FooterControl.FindControl("txtfootergender").Focus()
                         Exit Sub
                     End If
 
-
-                    Dim objrpt As Repeater
-                    objrpt = rptPregDetail
 
                     ' Copies every item back into the table, including rows hidden as removed, so
                     ' none of them are lost on rebind. ItemSlNo ends as the last item's serial,
                     ' and the new row gets that plus one. An empty list gives serial 1.
                     For i = 0 To rptPregDetail.Items.Count - 1
                         dRow = dtPregDetail.NewRow()
-                        dRow("PP_SLNO") = CType(objrpt.Items(i).FindControl("hidItemSlno"), HtmlInputHidden).Value
-                        dRow("PP_YEAR") = CType(objrpt.Items(i).FindControl("hidYear"), HtmlInputHidden).Value
-                        dRow("PP_GENDER") = CType(objrpt.Items(i).FindControl("hidGender"), HtmlInputHidden).Value
-                        dRow("PP_GESTAGE") = CType(objrpt.Items(i).FindControl("hidGestAge"), HtmlInputHidden).Value
-                        dRow("PP_BIRTHWT") = CType(objrpt.Items(i).FindControl("hidBirthWt"), HtmlInputHidden).Value
-                        dRow("PP_DELTYPE") = CType(objrpt.Items(i).FindControl("hidDelType"), HtmlInputHidden).Value
-                        dRow("PP_BIRTHPLACE") = CType(objrpt.Items(i).FindControl("hidBirthPlace"), HtmlInputHidden).Value
-                        dRow("PP_DURATION") = CType(objrpt.Items(i).FindControl("hidDuration"), HtmlInputHidden).Value
-                        dRow("PPC_CURRSTATUS") = CType(objrpt.Items(i).FindControl("hidCurStatus"), HtmlInputHidden).Value
-                        dRow("PP_COMMENTS") = CType(objrpt.Items(i).FindControl("hidComments"), HtmlInputHidden).Value
-                        dRow("Saved") = CType(objrpt.Items(i).FindControl("hidSaved"), HtmlInputHidden).Value
-                        dRow("Removed") = CType(objrpt.Items(i).FindControl("hidRemoved"), HtmlInputHidden).Value
-                        dRow("OPN_KEY") = CType(objrpt.Items(i).FindControl("hidOPNKey"), HtmlInputHidden).Value
+                        dRow("PP_SLNO") = CType(rptPregDetail.Items(i).FindControl("hidItemSlno"), HtmlInputHidden).Value
+                        dRow("PP_YEAR") = CType(rptPregDetail.Items(i).FindControl("hidYear"), HtmlInputHidden).Value
+                        dRow("PP_GENDER") = CType(rptPregDetail.Items(i).FindControl("hidGender"), HtmlInputHidden).Value
+                        dRow("PP_GESTAGE") = CType(rptPregDetail.Items(i).FindControl("hidGestAge"), HtmlInputHidden).Value
+                        dRow("PP_BIRTHWT") = CType(rptPregDetail.Items(i).FindControl("hidBirthWt"), HtmlInputHidden).Value
+                        dRow("PP_DELTYPE") = CType(rptPregDetail.Items(i).FindControl("hidDelType"), HtmlInputHidden).Value
+                        dRow("PP_BIRTHPLACE") = CType(rptPregDetail.Items(i).FindControl("hidBirthPlace"), HtmlInputHidden).Value
+                        dRow("PP_DURATION") = CType(rptPregDetail.Items(i).FindControl("hidDuration"), HtmlInputHidden).Value
+                        dRow("PPC_CURRSTATUS") = CType(rptPregDetail.Items(i).FindControl("hidCurStatus"), HtmlInputHidden).Value
+                        dRow("PP_COMMENTS") = CType(rptPregDetail.Items(i).FindControl("hidComments"), HtmlInputHidden).Value
+                        dRow("Saved") = CType(rptPregDetail.Items(i).FindControl("hidSaved"), HtmlInputHidden).Value
+                        dRow("Removed") = CType(rptPregDetail.Items(i).FindControl("hidRemoved"), HtmlInputHidden).Value
+                        dRow("OPN_KEY") = CType(rptPregDetail.Items(i).FindControl("hidOPNKey"), HtmlInputHidden).Value
                         dtPregDetail.Rows.Add(dRow)
                         ItemSlNo = dRow("PP_SLNO")
                     Next
-                    Dim FooterControl As Control = rptPregDetail.Controls(rptPregDetail.Controls.Count - 1).Controls(0)
 
                     ' A row is updated in place only in edit mode and when the footer's serial and
                     ' OPN key match an existing row. The mode is cleared so the next submit
@@ -170,15 +162,13 @@ Partial Class EMR_AntenatalNotes
             ' footer is submitted through AddRow while the mode is "E".
             Case "EditRow"
                 hdnMode.Value = "E"
-                Dim objrpt As Repeater
-                objrpt = rptPregDetail
                 dtPregDetail.Clear()
                 ' The command argument is "serial,OPN key". Both parts must be present, or
                 ' indexing (1) fails.
                 arrRowId = e.CommandArgument.ToString().Split(",")
 
                 For i = 0 To rptPregDetail.Items.Count - 1
-                    If arrRowId(0) = CType(objrpt.Items(i).FindControl("hidItemSlno"), HtmlInputHidden).Value And arrRowId(1) = CType(rptPregDetail.Items(i).FindControl("hidOPNKey"), HtmlInputHidden).Value Then
+                    If arrRowId(0) = CType(rptPregDetail.Items(i).FindControl("hidItemSlno"), HtmlInputHidden).Value And arrRowId(1) = CType(rptPregDetail.Items(i).FindControl("hidOPNKey"), HtmlInputHidden).Value Then
                         With rptPregDetail.Controls(rptPregDetail.Controls.Count - 1).Controls(0)
                             CType(.FindControl("hidfooterItemSlno"), HtmlInputHidden).Value = CType(rptPregDetail.Items(i).FindControl("hidItemSlno"), HtmlInputHidden).Value
                             CType(.FindControl("txtfooteryear"), HtmlInputText).Value = CType(rptPregDetail.Items(i).FindControl("hidYear"), HtmlInputHidden).Value
@@ -203,43 +193,41 @@ Partial Class EMR_AntenatalNotes
             Case "DeleteRow"
 
 
-                Dim objrpt As Repeater
-                objrpt = rptPregDetail
                 dtPregDetail.Clear()
                 arrRowId = e.CommandArgument.ToString().Split(",")
 
                 For i = 0 To rptPregDetail.Items.Count - 1
                     ' Keeps every row except the target, and keeps the target too if it is already
                     ' saved.
-                    If arrRowId(0) <> CType(objrpt.Items(i).FindControl("hidItemSlno"), HtmlInputHidden).Value Or arrRowId(1) <> CType(objrpt.Items(i).FindControl("hidOPNKey"), HtmlInputHidden).Value Or CType(objrpt.Items(i).FindControl("hidSaved"), HtmlInputHidden).Value = "T" Then
+                    If arrRowId(0) <> CType(rptPregDetail.Items(i).FindControl("hidItemSlno"), HtmlInputHidden).Value Or arrRowId(1) <> CType(rptPregDetail.Items(i).FindControl("hidOPNKey"), HtmlInputHidden).Value Or CType(rptPregDetail.Items(i).FindControl("hidSaved"), HtmlInputHidden).Value = "T" Then
 
 
                         dRow = dtPregDetail.NewRow()
                         ' Unsaved rows are renumbered on from the row before them; saved rows,
                         ' hidden removed ones included, keep the serial they are stored under. For
                         ' example, deleting unsaved row 2 of three gives serials 1 and 2.
-                        ItemSlNo = If(CType(objrpt.Items(i).FindControl("hidSaved"), HtmlInputHidden).Value = "T", CInt(CType(objrpt.Items(i).FindControl("hidItemSlno"), HtmlInputHidden).Value), ItemSlNo + 1)
+                        ItemSlNo = If(CType(rptPregDetail.Items(i).FindControl("hidSaved"), HtmlInputHidden).Value = "T", CInt(CType(rptPregDetail.Items(i).FindControl("hidItemSlno"), HtmlInputHidden).Value), ItemSlNo + 1)
                         dRow("PP_SLNO") = ItemSlNo
-                        dRow("PP_YEAR") = CType(objrpt.Items(i).FindControl("hidYear"), HtmlInputHidden).Value
-                        dRow("PP_GENDER") = CType(objrpt.Items(i).FindControl("hidGender"), HtmlInputHidden).Value
-                        dRow("PP_GESTAGE") = CType(objrpt.Items(i).FindControl("hidGestAge"), HtmlInputHidden).Value
-                        dRow("PP_BIRTHWT") = CType(objrpt.Items(i).FindControl("hidBirthWt"), HtmlInputHidden).Value
-                        dRow("PP_DELTYPE") = CType(objrpt.Items(i).FindControl("hidDelType"), HtmlInputHidden).Value
-                        dRow("PP_BIRTHPLACE") = CType(objrpt.Items(i).FindControl("hidBirthPlace"), HtmlInputHidden).Value
-                        dRow("PP_DURATION") = CType(objrpt.Items(i).FindControl("hidDuration"), HtmlInputHidden).Value
-                        dRow("PPC_CURRSTATUS") = CType(objrpt.Items(i).FindControl("hidCurStatus"), HtmlInputHidden).Value
-                        dRow("PP_COMMENTS") = CType(objrpt.Items(i).FindControl("hidComments"), HtmlInputHidden).Value
-                        dRow("Saved") = CType(objrpt.Items(i).FindControl("hidSaved"), HtmlInputHidden).Value
+                        dRow("PP_YEAR") = CType(rptPregDetail.Items(i).FindControl("hidYear"), HtmlInputHidden).Value
+                        dRow("PP_GENDER") = CType(rptPregDetail.Items(i).FindControl("hidGender"), HtmlInputHidden).Value
+                        dRow("PP_GESTAGE") = CType(rptPregDetail.Items(i).FindControl("hidGestAge"), HtmlInputHidden).Value
+                        dRow("PP_BIRTHWT") = CType(rptPregDetail.Items(i).FindControl("hidBirthWt"), HtmlInputHidden).Value
+                        dRow("PP_DELTYPE") = CType(rptPregDetail.Items(i).FindControl("hidDelType"), HtmlInputHidden).Value
+                        dRow("PP_BIRTHPLACE") = CType(rptPregDetail.Items(i).FindControl("hidBirthPlace"), HtmlInputHidden).Value
+                        dRow("PP_DURATION") = CType(rptPregDetail.Items(i).FindControl("hidDuration"), HtmlInputHidden).Value
+                        dRow("PPC_CURRSTATUS") = CType(rptPregDetail.Items(i).FindControl("hidCurStatus"), HtmlInputHidden).Value
+                        dRow("PP_COMMENTS") = CType(rptPregDetail.Items(i).FindControl("hidComments"), HtmlInputHidden).Value
+                        dRow("Saved") = CType(rptPregDetail.Items(i).FindControl("hidSaved"), HtmlInputHidden).Value
                         ' Only the targeted saved row gets the new removed flag. Every other row
                         ' keeps its previous flag.
-                        If arrRowId(0) = CType(objrpt.Items(i).FindControl("hidItemSlno"), HtmlInputHidden).Value And arrRowId(1) = CType(objrpt.Items(i).FindControl("hidOPNKey"), HtmlInputHidden).Value And CType(objrpt.Items(i).FindControl("hidSaved"), HtmlInputHidden).Value = "T" Then
+                        If arrRowId(0) = CType(rptPregDetail.Items(i).FindControl("hidItemSlno"), HtmlInputHidden).Value And arrRowId(1) = CType(rptPregDetail.Items(i).FindControl("hidOPNKey"), HtmlInputHidden).Value And CType(rptPregDetail.Items(i).FindControl("hidSaved"), HtmlInputHidden).Value = "T" Then
                             dRow("Removed") = "T"
                         Else
-                            dRow("Removed") = CType(objrpt.Items(i).FindControl("hidRemoved"), HtmlInputHidden).Value
+                            dRow("Removed") = CType(rptPregDetail.Items(i).FindControl("hidRemoved"), HtmlInputHidden).Value
                         End If
 
 
-                        dRow("OPN_KEY") = CType(objrpt.Items(i).FindControl("hidOPNKey"), HtmlInputHidden).Value
+                        dRow("OPN_KEY") = CType(rptPregDetail.Items(i).FindControl("hidOPNKey"), HtmlInputHidden).Value
                         dtPregDetail.Rows.Add(dRow)
                     End If
 
