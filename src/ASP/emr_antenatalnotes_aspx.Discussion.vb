@@ -10,7 +10,6 @@ Partial Public Class emr_antenatalnotes_aspx
 
     <System.Diagnostics.DebuggerNonUserCode()>
     Private Function __BuildControltxtworkplan() As HtmlTextArea
-        Dim result As HtmlTextArea
         Dim ctrl As New HtmlTextArea()
         txtworkplan = ctrl
         ctrl.TemplateControl = Me
@@ -19,26 +18,22 @@ Partial Public Class emr_antenatalnotes_aspx
         CType(ctrl, IAttributeAccessor).SetAttribute("class", "clstextarea")
         CType(ctrl, IAttributeAccessor).SetAttribute("style", "width: 97%;")
         CType(ctrl, IAttributeAccessor).SetAttribute("maxlength", "70")
-        result = ctrl
-        Return result
+        Return ctrl
     End Function
 
     <System.Diagnostics.DebuggerNonUserCode()>
     Private Function __BuildControlchkexercise() As HtmlInputCheckBox
-        Dim result As HtmlInputCheckBox
         Dim ctrl As New HtmlInputCheckBox()
         chkexercise = ctrl
         ctrl.TemplateControl = Me
         CType(ctrl, IAttributeAccessor).SetAttribute("type", "checkbox")
         ctrl.ID = "chkexercise"
         CType(ctrl, IAttributeAccessor).SetAttribute("class", "clscheckbox")
-        result = ctrl
-        Return result
+        Return ctrl
     End Function
 
     <System.Diagnostics.DebuggerNonUserCode()>
     Private Function __BuildControltxtexercise() As HtmlTextArea
-        Dim result As HtmlTextArea
         Dim ctrl As New HtmlTextArea()
         txtexercise = ctrl
         ctrl.TemplateControl = Me
@@ -47,26 +42,22 @@ Partial Public Class emr_antenatalnotes_aspx
         CType(ctrl, IAttributeAccessor).SetAttribute("class", "clstextarea")
         CType(ctrl, IAttributeAccessor).SetAttribute("style", "width: 97%;")
         CType(ctrl, IAttributeAccessor).SetAttribute("maxlength", "70")
-        result = ctrl
-        Return result
+        Return ctrl
     End Function
 
     <System.Diagnostics.DebuggerNonUserCode()>
     Private Function __BuildControlchkCoitus() As HtmlInputCheckBox
-        Dim result As HtmlInputCheckBox
         Dim ctrl As New HtmlInputCheckBox()
         chkCoitus = ctrl
         ctrl.TemplateControl = Me
         CType(ctrl, IAttributeAccessor).SetAttribute("type", "checkbox")
         ctrl.ID = "chkCoitus"
         CType(ctrl, IAttributeAccessor).SetAttribute("class", "clscheckbox")
-        result = ctrl
-        Return result
+        Return ctrl
     End Function
 
     <System.Diagnostics.DebuggerNonUserCode()>
     Private Function __BuildControltxtCoitus() As HtmlTextArea
-        Dim result As HtmlTextArea
         Dim ctrl As New HtmlTextArea()
         txtCoitus = ctrl
         ctrl.TemplateControl = Me
@@ -75,26 +66,22 @@ Partial Public Class emr_antenatalnotes_aspx
         CType(ctrl, IAttributeAccessor).SetAttribute("class", "clstextarea")
         CType(ctrl, IAttributeAccessor).SetAttribute("style", "width: 97%;")
         CType(ctrl, IAttributeAccessor).SetAttribute("maxlength", "70")
-        result = ctrl
-        Return result
+        Return ctrl
     End Function
 
     <System.Diagnostics.DebuggerNonUserCode()>
     Private Function __BuildControlchkRest() As HtmlInputCheckBox
-        Dim result As HtmlInputCheckBox
         Dim ctrl As New HtmlInputCheckBox()
         chkRest = ctrl
         ctrl.TemplateControl = Me
         CType(ctrl, IAttributeAccessor).SetAttribute("type", "checkbox")
         ctrl.ID = "chkRest"
         CType(ctrl, IAttributeAccessor).SetAttribute("class", "clscheckbox")
-        result = ctrl
-        Return result
+        Return ctrl
     End Function
 
     <System.Diagnostics.DebuggerNonUserCode()>
     Private Function __BuildControltxtRest() As HtmlTextArea
-        Dim result As HtmlTextArea
         Dim ctrl As New HtmlTextArea()
         txtRest = ctrl
         ctrl.TemplateControl = Me
@@ -103,26 +90,22 @@ Partial Public Class emr_antenatalnotes_aspx
         CType(ctrl, IAttributeAccessor).SetAttribute("class", "clstextarea")
         CType(ctrl, IAttributeAccessor).SetAttribute("style", "width: 97%;")
         CType(ctrl, IAttributeAccessor).SetAttribute("maxlength", "70")
-        result = ctrl
-        Return result
+        Return ctrl
     End Function
 
     <System.Diagnostics.DebuggerNonUserCode()>
     Private Function __BuildControlchkTravel() As HtmlInputCheckBox
-        Dim result As HtmlInputCheckBox
         Dim ctrl As New HtmlInputCheckBox()
         chkTravel = ctrl
         ctrl.TemplateControl = Me
         CType(ctrl, IAttributeAccessor).SetAttribute("type", "checkbox")
         ctrl.ID = "chkTravel"
         CType(ctrl, IAttributeAccessor).SetAttribute("class", "clscheckbox")
-        result = ctrl
-        Return result
+        Return ctrl
     End Function
 
     <System.Diagnostics.DebuggerNonUserCode()>
     Private Function __BuildControltxtTravel() As HtmlTextArea
-        Dim result As HtmlTextArea
         Dim ctrl As New HtmlTextArea()
         txtTravel = ctrl
         ctrl.TemplateControl = Me
@@ -131,26 +114,22 @@ Partial Public Class emr_antenatalnotes_aspx
         CType(ctrl, IAttributeAccessor).SetAttribute("class", "clstextarea")
         CType(ctrl, IAttributeAccessor).SetAttribute("style", "width: 97%;")
         CType(ctrl, IAttributeAccessor).SetAttribute("maxlength", "70")
-        result = ctrl
-        Return result
+        Return ctrl
     End Function
 
     <System.Diagnostics.DebuggerNonUserCode()>
     Private Function __BuildControlchkPremature() As HtmlInputCheckBox
-        Dim result As HtmlInputCheckBox
         Dim ctrl As New HtmlInputCheckBox()
         chkPremature = ctrl
         ctrl.TemplateControl = Me
         CType(ctrl, IAttributeAccessor).SetAttribute("type", "checkbox")
         ctrl.ID = "chkPremature"
         CType(ctrl, IAttributeAccessor).SetAttribute("class", "clscheckbox")
-        result = ctrl
-        Return result
+        Return ctrl
     End Function
 
     <System.Diagnostics.DebuggerNonUserCode()>
     Private Function __BuildControltxtpremature() As HtmlTextArea
-        Dim result As HtmlTextArea
         Dim ctrl As New HtmlTextArea()
         txtpremature = ctrl
         ctrl.TemplateControl = Me
@@ -159,26 +138,22 @@ Partial Public Class emr_antenatalnotes_aspx
         CType(ctrl, IAttributeAccessor).SetAttribute("class", "clstextarea")
         CType(ctrl, IAttributeAccessor).SetAttribute("style", "width:97%;")
         CType(ctrl, IAttributeAccessor).SetAttribute("maxlength", "70")
-        result = ctrl
-        Return result
+        Return ctrl
     End Function
 
     <System.Diagnostics.DebuggerNonUserCode()>
     Private Function __BuildControlchkPregComplications() As HtmlInputCheckBox
-        Dim result As HtmlInputCheckBox
         Dim ctrl As New HtmlInputCheckBox()
         chkPregComplications = ctrl
         ctrl.TemplateControl = Me
         CType(ctrl, IAttributeAccessor).SetAttribute("type", "checkbox")
         ctrl.ID = "chkPregComplications"
         CType(ctrl, IAttributeAccessor).SetAttribute("class", "clscheckbox")
-        result = ctrl
-        Return result
+        Return ctrl
     End Function
 
     <System.Diagnostics.DebuggerNonUserCode()>
     Private Function __BuildControltxtComplications() As HtmlTextArea
-        Dim result As HtmlTextArea
         Dim ctrl As New HtmlTextArea()
         txtComplications = ctrl
         ctrl.TemplateControl = Me
@@ -187,26 +162,22 @@ Partial Public Class emr_antenatalnotes_aspx
         CType(ctrl, IAttributeAccessor).SetAttribute("class", "clstextarea")
         CType(ctrl, IAttributeAccessor).SetAttribute("style", "width:97%;")
         CType(ctrl, IAttributeAccessor).SetAttribute("maxlength", "3000")
-        result = ctrl
-        Return result
+        Return ctrl
     End Function
 
     <System.Diagnostics.DebuggerNonUserCode()>
     Private Function __BuildControlchkprenatalclass() As HtmlInputCheckBox
-        Dim result As HtmlInputCheckBox
         Dim ctrl As New HtmlInputCheckBox()
         chkprenatalclass = ctrl
         ctrl.TemplateControl = Me
         CType(ctrl, IAttributeAccessor).SetAttribute("type", "checkbox")
         ctrl.ID = "chkprenatalclass"
         CType(ctrl, IAttributeAccessor).SetAttribute("class", "clscheckbox")
-        result = ctrl
-        Return result
+        Return ctrl
     End Function
 
     <System.Diagnostics.DebuggerNonUserCode()>
     Private Function __BuildControltxtprenatalclasses() As HtmlTextArea
-        Dim result As HtmlTextArea
         Dim ctrl As New HtmlTextArea()
         txtprenatalclasses = ctrl
         ctrl.TemplateControl = Me
@@ -215,26 +186,22 @@ Partial Public Class emr_antenatalnotes_aspx
         CType(ctrl, IAttributeAccessor).SetAttribute("class", "clstextarea")
         CType(ctrl, IAttributeAccessor).SetAttribute("style", "width:97%;")
         CType(ctrl, IAttributeAccessor).SetAttribute("maxlength", "70")
-        result = ctrl
-        Return result
+        Return ctrl
     End Function
 
     <System.Diagnostics.DebuggerNonUserCode()>
     Private Function __BuildControlchkdentalcare() As HtmlInputCheckBox
-        Dim result As HtmlInputCheckBox
         Dim ctrl As New HtmlInputCheckBox()
         chkdentalcare = ctrl
         ctrl.TemplateControl = Me
         CType(ctrl, IAttributeAccessor).SetAttribute("type", "checkbox")
         ctrl.ID = "chkdentalcare"
         CType(ctrl, IAttributeAccessor).SetAttribute("class", "clscheckbox")
-        result = ctrl
-        Return result
+        Return ctrl
     End Function
 
     <System.Diagnostics.DebuggerNonUserCode()>
     Private Function __BuildControltxtDentalCare() As HtmlTextArea
-        Dim result As HtmlTextArea
         Dim ctrl As New HtmlTextArea()
         txtDentalCare = ctrl
         ctrl.TemplateControl = Me
@@ -243,26 +210,22 @@ Partial Public Class emr_antenatalnotes_aspx
         CType(ctrl, IAttributeAccessor).SetAttribute("class", "clstextarea")
         CType(ctrl, IAttributeAccessor).SetAttribute("style", "width:97%;")
         CType(ctrl, IAttributeAccessor).SetAttribute("maxlength", "70")
-        result = ctrl
-        Return result
+        Return ctrl
     End Function
 
     <System.Diagnostics.DebuggerNonUserCode()>
     Private Function __BuildControlchkBrestfeeding() As HtmlInputCheckBox
-        Dim result As HtmlInputCheckBox
         Dim ctrl As New HtmlInputCheckBox()
         chkBrestfeeding = ctrl
         ctrl.TemplateControl = Me
         CType(ctrl, IAttributeAccessor).SetAttribute("type", "checkbox")
         ctrl.ID = "chkBrestfeeding"
         CType(ctrl, IAttributeAccessor).SetAttribute("class", "clscheckbox")
-        result = ctrl
-        Return result
+        Return ctrl
     End Function
 
     <System.Diagnostics.DebuggerNonUserCode()>
     Private Function __BuildControltxtBreastfeed() As HtmlTextArea
-        Dim result As HtmlTextArea
         Dim ctrl As New HtmlTextArea()
         txtBreastfeed = ctrl
         ctrl.TemplateControl = Me
@@ -271,26 +234,22 @@ Partial Public Class emr_antenatalnotes_aspx
         CType(ctrl, IAttributeAccessor).SetAttribute("class", "clstextarea")
         CType(ctrl, IAttributeAccessor).SetAttribute("style", "width:97%;")
         CType(ctrl, IAttributeAccessor).SetAttribute("maxlength", "70")
-        result = ctrl
-        Return result
+        Return ctrl
     End Function
 
     <System.Diagnostics.DebuggerNonUserCode()>
     Private Function __BuildControlchkNutrition() As HtmlInputCheckBox
-        Dim result As HtmlInputCheckBox
         Dim ctrl As New HtmlInputCheckBox()
         chkNutrition = ctrl
         ctrl.TemplateControl = Me
         CType(ctrl, IAttributeAccessor).SetAttribute("type", "checkbox")
         ctrl.ID = "chkNutrition"
         CType(ctrl, IAttributeAccessor).SetAttribute("class", "clscheckbox")
-        result = ctrl
-        Return result
+        Return ctrl
     End Function
 
     <System.Diagnostics.DebuggerNonUserCode()>
     Private Function __BuildControltxtNutrition() As HtmlTextArea
-        Dim result As HtmlTextArea
         Dim ctrl As New HtmlTextArea()
         txtNutrition = ctrl
         ctrl.TemplateControl = Me
@@ -299,26 +258,22 @@ Partial Public Class emr_antenatalnotes_aspx
         CType(ctrl, IAttributeAccessor).SetAttribute("class", "clstextarea")
         CType(ctrl, IAttributeAccessor).SetAttribute("style", "width:97%;")
         CType(ctrl, IAttributeAccessor).SetAttribute("maxlength", "70")
-        result = ctrl
-        Return result
+        Return ctrl
     End Function
 
     <System.Diagnostics.DebuggerNonUserCode()>
     Private Function __BuildControlchkDiet() As HtmlInputCheckBox
-        Dim result As HtmlInputCheckBox
         Dim ctrl As New HtmlInputCheckBox()
         chkDiet = ctrl
         ctrl.TemplateControl = Me
         CType(ctrl, IAttributeAccessor).SetAttribute("type", "checkbox")
         ctrl.ID = "chkDiet"
         CType(ctrl, IAttributeAccessor).SetAttribute("class", "clscheckbox")
-        result = ctrl
-        Return result
+        Return ctrl
     End Function
 
     <System.Diagnostics.DebuggerNonUserCode()>
     Private Function __BuildControltxtDiet() As HtmlTextArea
-        Dim result As HtmlTextArea
         Dim ctrl As New HtmlTextArea()
         txtDiet = ctrl
         ctrl.TemplateControl = Me
@@ -327,26 +282,22 @@ Partial Public Class emr_antenatalnotes_aspx
         CType(ctrl, IAttributeAccessor).SetAttribute("class", "clstextarea")
         CType(ctrl, IAttributeAccessor).SetAttribute("style", "width:97%;")
         CType(ctrl, IAttributeAccessor).SetAttribute("maxlength", "70")
-        result = ctrl
-        Return result
+        Return ctrl
     End Function
 
     <System.Diagnostics.DebuggerNonUserCode()>
     Private Function __BuildControlchkBreastCare() As HtmlInputCheckBox
-        Dim result As HtmlInputCheckBox
         Dim ctrl As New HtmlInputCheckBox()
         chkBreastCare = ctrl
         ctrl.TemplateControl = Me
         CType(ctrl, IAttributeAccessor).SetAttribute("type", "checkbox")
         ctrl.ID = "chkBreastCare"
         CType(ctrl, IAttributeAccessor).SetAttribute("class", "clscheckbox")
-        result = ctrl
-        Return result
+        Return ctrl
     End Function
 
     <System.Diagnostics.DebuggerNonUserCode()>
     Private Function __BuildControltxtBreastCare() As HtmlTextArea
-        Dim result As HtmlTextArea
         Dim ctrl As New HtmlTextArea()
         txtBreastCare = ctrl
         ctrl.TemplateControl = Me
@@ -355,26 +306,22 @@ Partial Public Class emr_antenatalnotes_aspx
         CType(ctrl, IAttributeAccessor).SetAttribute("class", "clstextarea")
         CType(ctrl, IAttributeAccessor).SetAttribute("style", "width:97%;")
         CType(ctrl, IAttributeAccessor).SetAttribute("maxlength", "70")
-        result = ctrl
-        Return result
+        Return ctrl
     End Function
 
     <System.Diagnostics.DebuggerNonUserCode()>
     Private Function __BuildControlchkFMCounts() As HtmlInputCheckBox
-        Dim result As HtmlInputCheckBox
         Dim ctrl As New HtmlInputCheckBox()
         chkFMCounts = ctrl
         ctrl.TemplateControl = Me
         CType(ctrl, IAttributeAccessor).SetAttribute("type", "checkbox")
         ctrl.ID = "chkFMCounts"
         CType(ctrl, IAttributeAccessor).SetAttribute("class", "clscheckbox")
-        result = ctrl
-        Return result
+        Return ctrl
     End Function
 
     <System.Diagnostics.DebuggerNonUserCode()>
     Private Function __BuildControltxtFMcount() As HtmlTextArea
-        Dim result As HtmlTextArea
         Dim ctrl As New HtmlTextArea()
         txtFMcount = ctrl
         ctrl.TemplateControl = Me
@@ -383,26 +330,22 @@ Partial Public Class emr_antenatalnotes_aspx
         CType(ctrl, IAttributeAccessor).SetAttribute("class", "clstextarea")
         CType(ctrl, IAttributeAccessor).SetAttribute("style", "width:97%;")
         CType(ctrl, IAttributeAccessor).SetAttribute("maxlength", "70")
-        result = ctrl
-        Return result
+        Return ctrl
     End Function
 
     <System.Diagnostics.DebuggerNonUserCode()>
     Private Function __BuildControlchkPainRelief() As HtmlInputCheckBox
-        Dim result As HtmlInputCheckBox
         Dim ctrl As New HtmlInputCheckBox()
         chkPainRelief = ctrl
         ctrl.TemplateControl = Me
         CType(ctrl, IAttributeAccessor).SetAttribute("type", "checkbox")
         ctrl.ID = "chkPainRelief"
         CType(ctrl, IAttributeAccessor).SetAttribute("class", "clscheckbox")
-        result = ctrl
-        Return result
+        Return ctrl
     End Function
 
     <System.Diagnostics.DebuggerNonUserCode()>
     Private Function __BuildControltxtPainRelief() As HtmlTextArea
-        Dim result As HtmlTextArea
         Dim ctrl As New HtmlTextArea()
         txtPainRelief = ctrl
         ctrl.TemplateControl = Me
@@ -411,26 +354,22 @@ Partial Public Class emr_antenatalnotes_aspx
         CType(ctrl, IAttributeAccessor).SetAttribute("class", "clstextarea")
         CType(ctrl, IAttributeAccessor).SetAttribute("style", "width:97%;")
         CType(ctrl, IAttributeAccessor).SetAttribute("maxlength", "70")
-        result = ctrl
-        Return result
+        Return ctrl
     End Function
 
     <System.Diagnostics.DebuggerNonUserCode()>
     Private Function __BuildControlchkDeliveryType() As HtmlInputCheckBox
-        Dim result As HtmlInputCheckBox
         Dim ctrl As New HtmlInputCheckBox()
         chkDeliveryType = ctrl
         ctrl.TemplateControl = Me
         CType(ctrl, IAttributeAccessor).SetAttribute("type", "checkbox")
         ctrl.ID = "chkDeliveryType"
         CType(ctrl, IAttributeAccessor).SetAttribute("class", "clscheckbox")
-        result = ctrl
-        Return result
+        Return ctrl
     End Function
 
     <System.Diagnostics.DebuggerNonUserCode()>
     Private Function __BuildControltxtDeliveryType() As HtmlTextArea
-        Dim result As HtmlTextArea
         Dim ctrl As New HtmlTextArea()
         txtDeliveryType = ctrl
         ctrl.TemplateControl = Me
@@ -439,26 +378,22 @@ Partial Public Class emr_antenatalnotes_aspx
         CType(ctrl, IAttributeAccessor).SetAttribute("class", "clstextarea")
         CType(ctrl, IAttributeAccessor).SetAttribute("style", "width:97%;")
         CType(ctrl, IAttributeAccessor).SetAttribute("maxlength", "70")
-        result = ctrl
-        Return result
+        Return ctrl
     End Function
 
     <System.Diagnostics.DebuggerNonUserCode()>
     Private Function __BuildControlchkLabourSupport() As HtmlInputCheckBox
-        Dim result As HtmlInputCheckBox
         Dim ctrl As New HtmlInputCheckBox()
         chkLabourSupport = ctrl
         ctrl.TemplateControl = Me
         CType(ctrl, IAttributeAccessor).SetAttribute("type", "checkbox")
         ctrl.ID = "chkLabourSupport"
         CType(ctrl, IAttributeAccessor).SetAttribute("class", "clscheckbox")
-        result = ctrl
-        Return result
+        Return ctrl
     End Function
 
     <System.Diagnostics.DebuggerNonUserCode()>
     Private Function __BuildControltxtLabourSupport() As HtmlTextArea
-        Dim result As HtmlTextArea
         Dim ctrl As New HtmlTextArea()
         txtLabourSupport = ctrl
         ctrl.TemplateControl = Me
@@ -469,26 +404,22 @@ Partial Public Class emr_antenatalnotes_aspx
         CType(ctrl, IAttributeAccessor).SetAttribute("maxlength", "70")
         Dim parser As IParserAccessor = ctrl
         parser.AddParsedSubObject(New LiteralControl(" "))
-        result = ctrl
-        Return result
+        Return ctrl
     End Function
 
     <System.Diagnostics.DebuggerNonUserCode()>
     Private Function __BuildControlchkEarlydischarge() As HtmlInputCheckBox
-        Dim result As HtmlInputCheckBox
         Dim ctrl As New HtmlInputCheckBox()
         chkEarlydischarge = ctrl
         ctrl.TemplateControl = Me
         CType(ctrl, IAttributeAccessor).SetAttribute("type", "checkbox")
         ctrl.ID = "chkEarlydischarge"
         CType(ctrl, IAttributeAccessor).SetAttribute("class", "clscheckbox")
-        result = ctrl
-        Return result
+        Return ctrl
     End Function
 
     <System.Diagnostics.DebuggerNonUserCode()>
     Private Function __BuildControltxtEarlydischarge() As HtmlTextArea
-        Dim result As HtmlTextArea
         Dim ctrl As New HtmlTextArea()
         txtEarlydischarge = ctrl
         ctrl.TemplateControl = Me
@@ -497,26 +428,22 @@ Partial Public Class emr_antenatalnotes_aspx
         CType(ctrl, IAttributeAccessor).SetAttribute("class", "clstextarea")
         CType(ctrl, IAttributeAccessor).SetAttribute("style", "width:97%;")
         CType(ctrl, IAttributeAccessor).SetAttribute("maxlength", "70")
-        result = ctrl
-        Return result
+        Return ctrl
     End Function
 
     <System.Diagnostics.DebuggerNonUserCode()>
     Private Function __BuildControlchkRoomin() As HtmlInputCheckBox
-        Dim result As HtmlInputCheckBox
         Dim ctrl As New HtmlInputCheckBox()
         chkRoomin = ctrl
         ctrl.TemplateControl = Me
         CType(ctrl, IAttributeAccessor).SetAttribute("type", "checkbox")
         ctrl.ID = "chkRoomin"
         CType(ctrl, IAttributeAccessor).SetAttribute("class", "clscheckbox")
-        result = ctrl
-        Return result
+        Return ctrl
     End Function
 
     <System.Diagnostics.DebuggerNonUserCode()>
     Private Function __BuildControltxtRoomin() As HtmlTextArea
-        Dim result As HtmlTextArea
         Dim ctrl As New HtmlTextArea()
         txtRoomin = ctrl
         ctrl.TemplateControl = Me
@@ -525,48 +452,40 @@ Partial Public Class emr_antenatalnotes_aspx
         CType(ctrl, IAttributeAccessor).SetAttribute("class", "clstextarea")
         CType(ctrl, IAttributeAccessor).SetAttribute("style", "width:97%;")
         CType(ctrl, IAttributeAccessor).SetAttribute("maxlength", "70")
-        result = ctrl
-        Return result
+        Return ctrl
     End Function
 
     <System.Diagnostics.DebuggerNonUserCode()>
     Private Function __BuildControlchkRiskIVD() As HtmlInputCheckBox
-        Dim result As HtmlInputCheckBox
         Dim ctrl As New HtmlInputCheckBox()
         chkRiskIVD = ctrl
         CType(ctrl, IAttributeAccessor).SetAttribute("type", "checkbox")
         ctrl.ID = "chkRiskIVD"
         CType(ctrl, IAttributeAccessor).SetAttribute("class", "clscheckbox")
-        result = ctrl
-        Return result
+        Return ctrl
     End Function
 
     <System.Diagnostics.DebuggerNonUserCode()>
     Private Function __BuildControl__control79() As HtmlTableCell
-        Dim result As HtmlTableCell
         Dim cell As New HtmlTableCell("td")
         Dim checkBox As HtmlInputCheckBox
         Dim parser As IParserAccessor = cell
         parser.AddParsedSubObject(New LiteralControl(vbCrLf & "                                            "))
         checkBox = __BuildControlchkRiskIVD()
         parser.AddParsedSubObject(checkBox)
-        result = cell
-        Return result
+        Return cell
     End Function
 
     <System.Diagnostics.DebuggerNonUserCode()>
     Private Function __BuildControl__control80() As HtmlTableCell
-        Dim result As HtmlTableCell
         Dim cell As New HtmlTableCell("td")
         Dim parser As IParserAccessor = cell
         parser.AddParsedSubObject(New LiteralControl(vbCrLf & "                                            <label for=""chkRiskIVD"">Risk of IVD</label>"))
-        result = cell
-        Return result
+        Return cell
     End Function
 
     <System.Diagnostics.DebuggerNonUserCode()>
     Private Function __BuildControltxtRiskIVD() As HtmlTextArea
-        Dim result As HtmlTextArea
         Dim ctrl As New HtmlTextArea()
         txtRiskIVD = ctrl
         ctrl.Disabled = True
@@ -574,8 +493,7 @@ Partial Public Class emr_antenatalnotes_aspx
         CType(ctrl, IAttributeAccessor).SetAttribute("class", "clstextarea")
         CType(ctrl, IAttributeAccessor).SetAttribute("style", "width:97%;")
         CType(ctrl, IAttributeAccessor).SetAttribute("maxlength", "70")
-        result = ctrl
-        Return result
+        Return ctrl
     End Function
 End Class
 End Namespace

@@ -11,15 +11,13 @@ Namespace ASP
         ''' </summary>
         <DebuggerNonUserCode()>
         Private Function __BuildControl__control81() As HtmlTableCell
-            Dim result As HtmlTableCell
             Dim cell As HtmlTableCell = New HtmlTableCell("td")
             Dim textArea As HtmlTextArea
             Dim parser As IParserAccessor = cell
             parser.AddParsedSubObject(New LiteralControl(vbCrLf & "                                            "))
             textArea = __BuildControltxtRiskIVD()
             parser.AddParsedSubObject(textArea)
-            result = cell
-            Return result
+            Return cell
         End Function
 
         ''' <summary>
@@ -42,7 +40,6 @@ Namespace ASP
         ''' </summary>
         <DebuggerNonUserCode()>
         Private Function __BuildControltrRiskIVD() As HtmlTableRow
-            Dim result As HtmlTableRow
             Dim row As HtmlTableRow = New HtmlTableRow()
             trRiskIVD = row
             ' Sets the page as the row's owning template control, which the control uses to
@@ -51,8 +48,7 @@ Namespace ASP
             ' Server code finds this row through this ID.
             row.ID = "trRiskIVD"
             __BuildControl__control78(row.Cells)
-            result = row
-            Return result
+            Return row
         End Function
 
         ''' <summary>
@@ -60,7 +56,6 @@ Namespace ASP
         ''' </summary>
         <DebuggerNonUserCode()>
         Private Function __BuildControlchkCircumcision() As HtmlInputCheckBox
-            Dim result As HtmlInputCheckBox
             Dim checkBox As HtmlInputCheckBox = New HtmlInputCheckBox()
             chkCircumcision = checkBox
             DirectCast(checkBox, IAttributeAccessor).SetAttribute("type", "checkbox")
@@ -68,32 +63,27 @@ Namespace ASP
             ' without the other breaks click-to-toggle on the label.
             checkBox.ID = "chkCircumcision"
             DirectCast(checkBox, IAttributeAccessor).SetAttribute("class", "clscheckbox")
-            result = checkBox
-            Return result
+            Return checkBox
         End Function
 
         <DebuggerNonUserCode()>
         Private Function __BuildControl__control83() As HtmlTableCell
-            Dim result As HtmlTableCell
             Dim cell As HtmlTableCell = New HtmlTableCell("td")
             Dim checkBox As HtmlInputCheckBox
             Dim parser As IParserAccessor = cell
             parser.AddParsedSubObject(New LiteralControl(vbCrLf & "                                            "))
             checkBox = __BuildControlchkCircumcision()
             parser.AddParsedSubObject(checkBox)
-            result = cell
-            Return result
+            Return cell
         End Function
 
         <DebuggerNonUserCode()>
         Private Function __BuildControl__control84() As HtmlTableCell
-            Dim result As HtmlTableCell
             Dim cell As HtmlTableCell = New HtmlTableCell("td")
             Dim parser As IParserAccessor = cell
             ' The for value must match the checkbox ID set in __BuildControlchkCircumcision.
             parser.AddParsedSubObject(New LiteralControl(vbCrLf & "                                            <label for=""chkCircumcision"">Circumcision</label>"))
-            result = cell
-            Return result
+            Return cell
         End Function
 
         ''' <summary>
@@ -101,7 +91,6 @@ Namespace ASP
         ''' </summary>
         <DebuggerNonUserCode()>
         Private Function __BuildControltxtCircumcision() As HtmlTextArea
-            Dim result As HtmlTextArea
             Dim textArea As HtmlTextArea = New HtmlTextArea()
             txtCircumcision = textArea
             ' Browsers do not post disabled fields, so this text is not submitted while the area
@@ -113,21 +102,18 @@ Namespace ASP
             ' Only the browser applies this 70-character limit. Nothing here checks the length of
             ' the posted value.
             DirectCast(textArea, IAttributeAccessor).SetAttribute("maxlength", "70")
-            result = textArea
-            Return result
+            Return textArea
         End Function
 
         <DebuggerNonUserCode()>
         Private Function __BuildControl__control85() As HtmlTableCell
-            Dim result As HtmlTableCell
             Dim cell As HtmlTableCell = New HtmlTableCell("td")
             Dim textArea As HtmlTextArea
             Dim parser As IParserAccessor = cell
             parser.AddParsedSubObject(New LiteralControl(vbCrLf & "                                            "))
             textArea = __BuildControltxtCircumcision()
             parser.AddParsedSubObject(textArea)
-            result = cell
-            Return result
+            Return cell
         End Function
 
         ''' <summary>
@@ -146,14 +132,12 @@ Namespace ASP
 
         <DebuggerNonUserCode()>
         Private Function __BuildControltrCircumcision() As HtmlTableRow
-            Dim result As HtmlTableRow
             Dim row As HtmlTableRow = New HtmlTableRow()
             trCircumcision = row
             row.TemplateControl = Me
             row.ID = "trCircumcision"
             __BuildControl__control82(row.Cells)
-            result = row
-            Return result
+            Return row
         End Function
 
         ''' <summary>
@@ -161,39 +145,33 @@ Namespace ASP
         ''' </summary>
         <DebuggerNonUserCode()>
         Private Function __BuildControlchkOthers() As HtmlInputCheckBox
-            Dim result As HtmlInputCheckBox
             Dim checkBox As HtmlInputCheckBox = New HtmlInputCheckBox()
             chkOthers = checkBox
             DirectCast(checkBox, IAttributeAccessor).SetAttribute("type", "checkbox")
             ' The "Others" label in the following cell targets this ID. Both must change together.
             checkBox.ID = "chkOthers"
             DirectCast(checkBox, IAttributeAccessor).SetAttribute("class", "clscheckbox")
-            result = checkBox
-            Return result
+            Return checkBox
         End Function
 
         <DebuggerNonUserCode()>
         Private Function __BuildControl__control87() As HtmlTableCell
-            Dim result As HtmlTableCell
             Dim cell As HtmlTableCell = New HtmlTableCell("td")
             Dim checkBox As HtmlInputCheckBox
             Dim parser As IParserAccessor = cell
             parser.AddParsedSubObject(New LiteralControl(vbCrLf & "                                            "))
             checkBox = __BuildControlchkOthers()
             parser.AddParsedSubObject(checkBox)
-            result = cell
-            Return result
+            Return cell
         End Function
 
         <DebuggerNonUserCode()>
         Private Function __BuildControl__control88() As HtmlTableCell
-            Dim result As HtmlTableCell
             Dim cell As HtmlTableCell = New HtmlTableCell("td")
             Dim parser As IParserAccessor = cell
             ' The for value must match the checkbox ID set in __BuildControlchkOthers.
             parser.AddParsedSubObject(New LiteralControl(vbCrLf & "                                            <label for=""chkOthers"">Others</label>"))
-            result = cell
-            Return result
+            Return cell
         End Function
 
         ''' <summary>
@@ -202,7 +180,6 @@ Namespace ASP
         ''' </summary>
         <DebuggerNonUserCode()>
         Private Function __BuildControltxtDiscussionOthers() As HtmlTextArea
-            Dim result As HtmlTextArea
             Dim textArea As HtmlTextArea = New HtmlTextArea()
             txtDiscussionOthers = textArea
             ' Browsers do not post disabled fields, so this text is not sent while the area is
@@ -213,21 +190,18 @@ Namespace ASP
             DirectCast(textArea, IAttributeAccessor).SetAttribute("style", "width:97%;")
             ' Only the browser enforces this limit. The posted value is not checked here.
             DirectCast(textArea, IAttributeAccessor).SetAttribute("maxlength", "70")
-            result = textArea
-            Return result
+            Return textArea
         End Function
 
         <DebuggerNonUserCode()>
         Private Function __BuildControl__control89() As HtmlTableCell
-            Dim result As HtmlTableCell
             Dim cell As HtmlTableCell = New HtmlTableCell("td")
             Dim textArea As HtmlTextArea
             Dim parser As IParserAccessor = cell
             parser.AddParsedSubObject(New LiteralControl(vbCrLf & "                                            "))
             textArea = __BuildControltxtDiscussionOthers()
             parser.AddParsedSubObject(textArea)
-            result = cell
-            Return result
+            Return cell
         End Function
 
         <DebuggerNonUserCode()>
@@ -242,14 +216,12 @@ Namespace ASP
 
         <DebuggerNonUserCode()>
         Private Function __BuildControltrOthers() As HtmlTableRow
-            Dim result As HtmlTableRow
             Dim row As HtmlTableRow = New HtmlTableRow()
             trOthers = row
             row.TemplateControl = Me
             row.ID = "trOthers"
             __BuildControl__control86(row.Cells)
-            result = row
-            Return result
+            Return row
         End Function
 
         ''' <summary>
@@ -257,7 +229,6 @@ Namespace ASP
         ''' </summary>
         <DebuggerNonUserCode()>
         Private Function __BuildControldivconfirmation() As HtmlGenericControl
-            Dim result As HtmlGenericControl
             Dim div As HtmlGenericControl = New HtmlGenericControl("div")
             divconfirmation = div
             div.TemplateControl = Me
@@ -268,8 +239,7 @@ Namespace ASP
             DirectCast(div, IAttributeAccessor).SetAttribute("style", "width: 20%; text-align: center; padding-top: 3%; padding-bottom: 2%; font-size: 12px; font-weight: bold; display: none;")
             Dim parser As IParserAccessor = div
             parser.AddParsedSubObject(New LiteralControl(vbCrLf & "                        "))
-            result = div
-            Return result
+            Return div
         End Function
 
         ''' <summary>
@@ -277,7 +247,6 @@ Namespace ASP
         ''' </summary>
         <DebuggerNonUserCode()>
         Private Function __BuildControlhidSaveflag() As HtmlInputHidden
-            Dim result As HtmlInputHidden
             Dim hidden As HtmlInputHidden = New HtmlInputHidden()
             hidSaveflag = hidden
             hidden.TemplateControl = Me
@@ -286,8 +255,7 @@ Namespace ASP
             ' Sets "F" as the first-render value. On postback the browser's posted value replaces
             ' it, because post data is loaded after the control is built.
             hidden.Value = "F"
-            result = hidden
-            Return result
+            Return hidden
         End Function
 
         ''' <summary>
@@ -296,14 +264,12 @@ Namespace ASP
         ''' </summary>
         <DebuggerNonUserCode()>
         Private Function __BuildControlhidOPNKey() As HtmlInputHidden
-            Dim result As HtmlInputHidden
             Dim hidden As HtmlInputHidden = New HtmlInputHidden()
             hidOPNKey = hidden
             hidden.TemplateControl = Me
             DirectCast(hidden, IAttributeAccessor).SetAttribute("type", "hidden")
             hidden.ID = "hidOPNKey"
-            result = hidden
-            Return result
+            Return hidden
         End Function
 
         ''' <summary>
@@ -312,14 +278,12 @@ Namespace ASP
         ''' </summary>
         <DebuggerNonUserCode()>
         Private Function __BuildControlhidStartOpnKey() As HtmlInputHidden
-            Dim result As HtmlInputHidden
             Dim hidden As HtmlInputHidden = New HtmlInputHidden()
             hidStartOpnKey = hidden
             hidden.TemplateControl = Me
             DirectCast(hidden, IAttributeAccessor).SetAttribute("type", "hidden")
             hidden.ID = "hidStartOpnKey"
-            result = hidden
-            Return result
+            Return hidden
         End Function
 
         ''' <summary>
@@ -327,14 +291,12 @@ Namespace ASP
         ''' </summary>
         <DebuggerNonUserCode()>
         Private Function __BuildControlhdnMode() As HtmlInputHidden
-            Dim result As HtmlInputHidden
             Dim hidden As HtmlInputHidden = New HtmlInputHidden()
             hdnMode = hidden
             hidden.TemplateControl = Me
             DirectCast(hidden, IAttributeAccessor).SetAttribute("type", "hidden")
             hidden.ID = "hdnMode"
-            result = hidden
-            Return result
+            Return hidden
         End Function
     End Class
 End Namespace
