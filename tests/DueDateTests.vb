@@ -1,7 +1,7 @@
 Imports System.Net.Http
 Imports System.Text
 
-''' <summary>Job 5: the page method GetEstimatedDuedate that the page's script calls when the LMP is entered.</summary>
+''' <summary>The page method GetEstimatedDuedate that the page's script calls when the LMP is entered.</summary>
 Public Class DueDateTests
 
     <Theory>

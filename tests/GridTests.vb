@@ -1,4 +1,4 @@
-''' <summary>Job 4: the previous pregnancies grid, through the repeater's own image buttons.</summary>
+''' <summary>The previous pregnancies grid, through the repeater's own image buttons.</summary>
 Public Class GridTests
 
     ''' <summary>Fills the footer and clicks its add button.</summary>

@@ -1,6 +1,6 @@
 Imports System.Net
 
-''' <summary>Jobs 1, 2 and 6: opening the form for a visit.</summary>
+''' <summary>Opening the form for a visit.</summary>
 Public Class OpenFormTests
 
     ''' <summary>Stores a consultation of the patient (visit 1, doctor D01) and returns its key.</summary>

@@ -1,4 +1,4 @@
-''' <summary>Job 3: saving the form through its own postback of btSave.</summary>
+''' <summary>Saving the form through its own postback of btSave.</summary>
 Public Class SaveTests
 
     Private Shared Function Day(offset As Integer) As String
