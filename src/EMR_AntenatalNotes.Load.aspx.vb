@@ -21,10 +21,9 @@ Partial Class EMR_AntenatalNotes
         Dim AntenatalBLL As New Cylaza.Mediware.CAS.Domain.AntenatalBLL
         Dim OpConsultDto As New Cylaza.Mediware.CAS.Core.OpConsultDto
         Dim OpConsultBLL As New Cylaza.Mediware.CAS.Domain.OpConsultBLL
-        Dim DiagnosisBLL As New Cylaza.Mediware.CAS.Domain.DiagnosisBLL
         Dim GenFunction As GenFunction = New GenFunction
-        Dim dsAntenatalNotes As New DataTable
-        Dim dsPrevpregnancy As New DataTable
+        Dim dtAntenatalNotes As New DataTable
+        Dim dtPrevPregnancy As New DataTable
         Dim AntenatalDetails As New DataTable
         Try
             OpConsultDto = OpConsultBLL.GetOpConsultation(Request("VisitNo"), Request("pt_no"), Request("DoCode"), "N")
@@ -34,13 +33,13 @@ Partial Class EMR_AntenatalNotes
                 ' The window is 365 days back from today. Across a 29 February, it starts one day
                 ' after the same calendar date a year before. Only row 0 is copied into the form
                 ' fields.
-                dsAntenatalNotes = AntenatalBLL.LoadAntenatalNotes(0, Request("pt_no"), "", Date.Today.AddDays(-365), Date.Today, "OBSTETRICS")
+                dtAntenatalNotes = AntenatalBLL.LoadAntenatalNotes(0, Request("pt_no"), "", Date.Today.AddDays(-365), Date.Today, "OBSTETRICS")
                 hidOPNKey.Value = OpConsultDto.OpnKey
-                If (dsAntenatalNotes IsNot Nothing) AndAlso dsAntenatalNotes.Rows.Count > 0 Then
+                If (dtAntenatalNotes IsNot Nothing) AndAlso dtAntenatalNotes.Rows.Count > 0 Then
                     ' History and discussion are built from the whole table before row 0 is read
                     ' for the form.
-                    LoadHistoryAndDiscussionDetails(dsAntenatalNotes)
-                    Dim dr As DataRow = dsAntenatalNotes.Rows(0)
+                    LoadHistoryAndDiscussionDetails(dtAntenatalNotes)
+                    Dim dr As DataRow = dtAntenatalNotes.Rows(0)
                     ' hdnChanged is raised when the loaded record belongs to a different
                     ' consultation than the current one. The form then shows data carried over
                     ' from an earlier visit.
@@ -346,9 +345,9 @@ Partial Class EMR_AntenatalNotes
 
                 ' The current consultation key is passed here. The no-consultation branch passes 0
                 ' instead.
-                dsPrevpregnancy = AntenatalBLL.LoadPrevPregnancyDetails(OpConsultDto.OpnKey, Request("PT_NO").ToString, "", Nothing, Nothing)
-                If (dsPrevpregnancy IsNot Nothing) AndAlso dsPrevpregnancy.Rows.Count > 0 Then
-                    rptPregDetail.DataSource = dsPrevpregnancy
+                dtPrevPregnancy = AntenatalBLL.LoadPrevPregnancyDetails(OpConsultDto.OpnKey, Request("PT_NO").ToString, "", Nothing, Nothing)
+                If (dtPrevPregnancy IsNot Nothing) AndAlso dtPrevPregnancy.Rows.Count > 0 Then
+                    rptPregDetail.DataSource = dtPrevPregnancy
                     rptPregDetail.DataBind()
                 Else
                     ' A null or empty result goes to InitialiseRepeater instead of binding an
@@ -360,10 +359,10 @@ Partial Class EMR_AntenatalNotes
                 ' Same 365-day OBSTETRICS query as the consultation branch, but with no wider
                 ' fallback. A record older than that leaves the course status at "N" and the start
                 ' key at 0.
-                dsAntenatalNotes = AntenatalBLL.LoadAntenatalNotes(0, Request("pt_no"), "", Date.Today.AddDays(-365), Date.Today, "OBSTETRICS")
-                If (dsAntenatalNotes IsNot Nothing) AndAlso dsAntenatalNotes.Rows.Count > 0 Then
-                    LoadHistoryAndDiscussionDetails(dsAntenatalNotes)
-                    Dim drStartOpn As DataRow = dsAntenatalNotes.Rows(0)
+                dtAntenatalNotes = AntenatalBLL.LoadAntenatalNotes(0, Request("pt_no"), "", Date.Today.AddDays(-365), Date.Today, "OBSTETRICS")
+                If (dtAntenatalNotes IsNot Nothing) AndAlso dtAntenatalNotes.Rows.Count > 0 Then
+                    LoadHistoryAndDiscussionDetails(dtAntenatalNotes)
+                    Dim drStartOpn As DataRow = dtAntenatalNotes.Rows(0)
                     hidStartOpnKey.Value = IIf(IsDBNull(drStartOpn("ANN_STARTOPNKEY")), 0, drStartOpn("ANN_STARTOPNKEY"))
                     selCoursestatus.Value = "C"
                 Else
@@ -371,14 +370,14 @@ Partial Class EMR_AntenatalNotes
                     selCoursestatus.Value = "N"
                 End If
 
-                If (dsAntenatalNotes IsNot Nothing) AndAlso dsAntenatalNotes.Rows.Count > 0 Then
+                If (dtAntenatalNotes IsNot Nothing) AndAlso dtAntenatalNotes.Rows.Count > 0 Then
                     ' With no current consultation, any loaded record comes from another one, so
                     ' hdnChanged is always raised here.
                     hdnChanged.Value = "1"
-                    LoadHistoryAndDiscussionDetails(dsAntenatalNotes)
+                    LoadHistoryAndDiscussionDetails(dtAntenatalNotes)
                     ' Same column-to-control mapping as in the consultation branch above. A change
                     ' to either list has to be made in both.
-                    Dim dr As DataRow = dsAntenatalNotes.Rows(0)
+                    Dim dr As DataRow = dtAntenatalNotes.Rows(0)
                     If Not IsDBNull(dr("AND_PHYEXAMDATE")) Then
                         txtphyexmdate.Value = dr("AND_PHYEXAMDATE")
                     End If
@@ -637,9 +636,9 @@ Partial Class EMR_AntenatalNotes
                 End If
 
                 ' 0 is passed because this branch has no consultation key.
-                dsPrevpregnancy = AntenatalBLL.LoadPrevPregnancyDetails(0, Request("PT_NO").ToString, "", Nothing, Nothing)
-                If (dsPrevpregnancy IsNot Nothing) AndAlso dsPrevpregnancy.Rows.Count > 0 Then
-                    rptPregDetail.DataSource = dsPrevpregnancy
+                dtPrevPregnancy = AntenatalBLL.LoadPrevPregnancyDetails(0, Request("PT_NO").ToString, "", Nothing, Nothing)
+                If (dtPrevPregnancy IsNot Nothing) AndAlso dtPrevPregnancy.Rows.Count > 0 Then
+                    rptPregDetail.DataSource = dtPrevPregnancy
                     rptPregDetail.DataBind()
                 Else
                     InitialiseRepeater()
