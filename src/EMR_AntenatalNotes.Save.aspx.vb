@@ -113,7 +113,7 @@ Partial Class EMR_AntenatalNotes
                 objantenataldto.TotalAbortions = 0
             End If
             If selCoursestatus.Value = "C" Then
-                objantenataldto.StartOpnKey = hidStartOpnKey.Value.ToString.Trim
+                objantenataldto.StartOpnKey = hidStartOpnKey.Value.Trim
             Else
                 objantenataldto.StartOpnKey = 0
             End If
@@ -156,7 +156,7 @@ Partial Class EMR_AntenatalNotes
                         Else
                             objprevDto.Removed = False
                         End If
-                        objprevDto.Docode = Request("DoCode").ToString.Trim()
+                        objprevDto.Docode = Request("DoCode").Trim()
                         If CType(rptPregDetail.Items(k).FindControl("hidOPNKey"), HtmlInputHidden).Value <> "" Then
                             objprevDto.OpnKey = CType(rptPregDetail.Items(k).FindControl("hidOPNKey"), HtmlInputHidden).Value
                         Else
