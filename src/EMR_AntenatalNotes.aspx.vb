@@ -13,21 +13,21 @@ Partial Class EMR_AntenatalNotes
     Inherits System.Web.UI.Page
 
     Protected Sub Page_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
-        Dim obj As GenFunction
+        Dim objGen As GenFunction
         If Not IsPostBack Then
-            obj = New GenFunction
-            obj.CheckSession()
+            objGen = New GenFunction
+            objGen.CheckSession()
             ' An empty table with no columns, so the repeater renders no rows on first load.
             Dim dt As New DataTable
             rptPregDetail.DataSource = dt
             rptPregDetail.DataBind()
             ' Len of Nothing is 0, so hdnFormat keeps its default when no Format is passed.
             If Len(Request("Format")) > 0 Then hdnFormat.Value = Request("Format")
-            Dim obj2 As New BloodBankBLL
+            Dim objBloodBank As New BloodBankBLL
             Dim dv As New DataView
-            Dim dt2 As New DataTable
-            dt2 = obj2.GetBloodGroups("")
-            dv = dt2.DefaultView
+            Dim dtBloodGroups As New DataTable
+            dtBloodGroups = objBloodBank.GetBloodGroups("")
+            dv = dtBloodGroups.DefaultView
             dv.Sort = "BGC_Alias asc"
             cmb_bloodgroup.Items.Clear()
             cmb_bloodgroup.DataSource = dv
