@@ -9,6 +9,9 @@ mkdir -p "$run"
 
 # PostgreSQL: the cluster, the emr role and database, the schema
 cluster=$(pg_lsclusters -h | awk 'NR==1 {print $1" "$2}')
+pgport=$(pg_lsclusters -h | awk 'NR==1 {print $3}')
+# a lock left by a server that died with the machine names a pid another process may now hold
+pg_ctlcluster $cluster status >/dev/null 2>&1 || rm -f "/var/run/postgresql/.s.PGSQL.$pgport.lock"
 pg_ctlcluster $cluster start 2>/dev/null || true
 su postgres -c "psql -qc \"DO \\\$\\\$BEGIN IF NOT EXISTS (SELECT FROM pg_roles WHERE rolname = 'emr') THEN CREATE ROLE emr LOGIN PASSWORD 'emr'; END IF; END\\\$\\\$\""
 su postgres -c "psql -tAc \"SELECT 1 FROM pg_database WHERE datname = 'emr'\"" | grep -q 1 || su postgres -c "createdb -O emr emr"
